@@ -466,14 +466,14 @@ Module ParametresEtTypes
             End If
         Next
 
-        gb = ImporterVirementSalaries.GbClasseur
+        gb = ImporterAgents.GbClasseur
         For Each c As Control In gb.Controls
             If TypeOf c Is ComboBox Then
                 addColumn(dt, c)
             End If
         Next
 
-        gb = ImporterVirementSalaries.GbColonne
+        gb = ImporterAgents.GbColonne
         For Each c As Control In gb.Controls
             If TypeOf c Is ComboBox Then
                 addColumn(dt, c)
@@ -493,6 +493,9 @@ Module ParametresEtTypes
                 addColumn(dt, c)
             End If
         Next
+
+        ' The daily counter of the prepaid-card file.
+        dt.Columns.Add("RefFichier", Type.GetType("System.String"))
 
         ' Only the index column gets a value. The file written therefore holds one row with no
         ' settings, while the schema file keeps every column.

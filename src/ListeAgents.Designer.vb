@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class GenerateurFichierAgents2
+Partial Class ListeAgents
     Inherits System.Windows.Forms.Form
 
     'Form remplace la méthode Dispose pour nettoyer la liste des composants.
@@ -24,7 +24,7 @@ Partial Class GenerateurFichierAgents2
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
         Dim Label9 As System.Windows.Forms.Label
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GenerateurFichierAgents2))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ListeAgents))
         Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
         Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
         Dim CinLabel As System.Windows.Forms.Label
@@ -463,7 +463,7 @@ Partial Class GenerateurFichierAgents2
         '
         'btnImporter
         '
-        Me.btnImporter.Enabled = False
+        Me.btnImporter.Enabled = True
         Me.btnImporter.Location = New System.Drawing.Point(15, 297)
         Me.btnImporter.Name = "btnImporter"
         Me.btnImporter.Size = New System.Drawing.Size(141, 23)
@@ -645,7 +645,7 @@ Partial Class GenerateurFichierAgents2
         Me.ProgressBarChargement.TabIndex = 53
         Me.ProgressBarChargement.Visible = False
         '
-        'GenerateurFichierAgents2
+        'ListeAgents
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -661,7 +661,7 @@ Partial Class GenerateurFichierAgents2
         Me.Controls.Add(Me.GbClasseur)
         Me.Controls.Add(Me.GroupBox1)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
-        Me.Name = "GenerateurFichierAgents2"
+        Me.Name = "ListeAgents"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Générateur de fichier Agent"
         Me.GroupBox1.ResumeLayout(False)

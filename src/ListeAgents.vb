@@ -1,7 +1,7 @@
 Imports System.Data.OleDb
 Imports System.IO
 
-Public Class GenerateurFichierAgents2
+Public Class ListeAgents
 
     Dim listFeuils() As String
     
@@ -135,63 +135,9 @@ Public Class GenerateurFichierAgents2
     End Sub
 
     Private Sub btnImporter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImporter.Click
-        dgv.Rows.Clear()
-        Dim dt As New DataTable
-        Dim da As OleDbDataAdapter = Nothing
-        Try
-            If extension.Equals(".csv", StringComparison.OrdinalIgnoreCase) Then
-                Dim file As String = txtPathFile.Text
-                Dim fieldText As String = ";"
-                Using parser As New Microsoft.VisualBasic.FileIO.TextFieldParser(file)
-                    parser.SetDelimiters(fieldText)
-                    ' This first read skips the header line.
-                    Dim currentRow As String() = parser.ReadFields
-                    Dim matricule, nom, cin As String
-                    While Not parser.EndOfData
-                        currentRow = parser.ReadFields()
-                        ' CSV fields are taken by SelectedIndex. This matches the field position
-                        ' only because Matricule, Nom and CIN have no blank item. A short line
-                        ' throws, and rows added before it stay in the grid.
-                        matricule = currentRow(CmbColumnMatricul.SelectedIndex)
-                        nom = currentRow(CmbColumnNom.SelectedIndex)
-                        cin = currentRow(CmbColumnCIN.SelectedIndex)
-                        ' A line is dropped only when all three values are empty.
-                        If matricule.Length > 0 Or nom.Length > 0 Or cin.Length > 0 Then
-                            dgv.Rows.Add({matricule, nom, cin})
-                        End If
-                    End While
-                    lblNbLigne.Text = dgv.Rows.Count()
-                End Using
-            ElseIf extension.Equals(".xls", StringComparison.OrdinalIgnoreCase) Then
-                Dim conStr As String = String.Format("Provider=Microsoft.Jet.OLEDB.4.0;Data Source={0};Extended Properties=Excel 8.0;", txtPathFile.Text)
-                ' The sheet name is bracket-quoted, with any "]" doubled.
-                da = New OleDbDataAdapter(String.Format("select * from [{0}]", cmbSheets.Text.Replace("]", "]]")), conStr)
-                da.Fill(dt)
-                Dim rowInvalide As DataRow
-                Dim matricule, nom, cin As String
-                For Each rowInvalide In dt.Rows()
-                    ' Excel columns are looked up by name. Values are trimmed of spaces and cut,
-                    ' so "  123456 " becomes "12345". CSV values are neither trimmed nor cut.
-                    matricule = rowInvalide(CmbColumnMatricul.Text).ToString
-                    matricule = Mid(matricule.Trim(" "c), 1, 5)
-                    nom = rowInvalide(CmbColumnNom.Text).ToString
-                    nom = Mid(nom.Trim(" "c), 1, 30)
-                    cin = rowInvalide(CmbColumnCIN.Text).ToString
-                    cin = Mid(cin.Trim(" "c), 1, 14)
-                    If matricule.Length > 0 Or nom.Length > 0 Or cin.Length > 0 Then
-                        dgv.Rows.Add({matricule, nom, cin})
-                    End If
-                Next
-                lblNbLigne.Text = dgv.Rows.Count()
-            End If
-
-        Catch ex As Exception
-            MsgBox(ex.Message)
-        Finally
-            If dt IsNot Nothing Then
-                dt.Dispose()
-            End If
-        End Try
+        ' The agents go into this form's own Agents table, which the grid shows.
+        ImporterAgents.DsGestionVirements = DsGestionVirements
+        ImporterAgents.ShowDialog()
     End Sub
 
     Private Sub cmbSheets_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbSheets.SelectedIndexChanged
@@ -324,7 +270,7 @@ Public Class GenerateurFichierAgents2
         dgv_Rows(Nothing, Nothing)
     End Sub
 
-    Private Sub GenerateurFichierAgents2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ListeAgents_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         With Me.DsGestionVirements.Operation.Rows
             ' Seeds the operation codes only when the table is empty, so rows are never
             ' duplicated. The blank first entry lets a row have no operation.
