@@ -24,6 +24,13 @@ Partial Class DialogDonneurOrdre
         Me.OK_Button = New System.Windows.Forms.Button()
         Me.Cancel_Button = New System.Windows.Forms.Button()
         Me.dgvComptes = New System.Windows.Forms.DataGridView()
+        Me.NumCompte = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Principal = New System.Windows.Forms.DataGridViewCheckBoxColumn()
+        Me.txtNumCompte = New System.Windows.Forms.TextBox()
+        Me.btnAjouter = New System.Windows.Forms.Button()
+        Me.btnModifier = New System.Windows.Forms.Button()
+        Me.btnSupprimer = New System.Windows.Forms.Button()
+        Me.btnPrincipal = New System.Windows.Forms.Button()
         Me.NumComptesDonneurBindingSource = New System.Windows.Forms.BindingSource(Me.components)
         Me.NumComptesDonneurTableAdapter = New GenerationVirements.DsGestionVirementsTableAdapters.NumComptesDonneurTableAdapter()
         Me.TableLayoutPanel1.SuspendLayout()
@@ -70,12 +77,71 @@ Partial Class DialogDonneurOrdre
         Me.dgvComptes.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.dgvComptes.AllowUserToAddRows = False
+        Me.dgvComptes.AllowUserToDeleteRows = False
+        Me.dgvComptes.ReadOnly = True
+        Me.dgvComptes.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.dgvComptes.AutoGenerateColumns = False
         Me.dgvComptes.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.dgvComptes.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.NumCompte, Me.Principal})
         Me.dgvComptes.DataSource = Me.NumComptesDonneurBindingSource
-        Me.dgvComptes.Location = New System.Drawing.Point(12, 12)
+        Me.dgvComptes.Location = New System.Drawing.Point(12, 41)
         Me.dgvComptes.Name = "dgvComptes"
-        Me.dgvComptes.Size = New System.Drawing.Size(425, 210)
+        Me.dgvComptes.Size = New System.Drawing.Size(425, 181)
         Me.dgvComptes.TabIndex = 0
+        '
+        'txtNumCompte
+        '
+        Me.txtNumCompte.Location = New System.Drawing.Point(12, 12)
+        Me.txtNumCompte.MaxLength = 24
+        Me.txtNumCompte.Name = "txtNumCompte"
+        Me.txtNumCompte.Size = New System.Drawing.Size(170, 20)
+        Me.txtNumCompte.TabIndex = 2
+        '
+        'btnAjouter
+        '
+        Me.btnAjouter.Location = New System.Drawing.Point(188, 10)
+        Me.btnAjouter.Name = "btnAjouter"
+        Me.btnAjouter.Size = New System.Drawing.Size(60, 23)
+        Me.btnAjouter.TabIndex = 3
+        Me.btnAjouter.Text = "Ajouter"
+        '
+        'btnModifier
+        '
+        Me.btnModifier.Location = New System.Drawing.Point(251, 10)
+        Me.btnModifier.Name = "btnModifier"
+        Me.btnModifier.Size = New System.Drawing.Size(60, 23)
+        Me.btnModifier.TabIndex = 4
+        Me.btnModifier.Text = "Modifier"
+        '
+        'btnSupprimer
+        '
+        Me.btnSupprimer.Location = New System.Drawing.Point(314, 10)
+        Me.btnSupprimer.Name = "btnSupprimer"
+        Me.btnSupprimer.Size = New System.Drawing.Size(60, 23)
+        Me.btnSupprimer.TabIndex = 5
+        Me.btnSupprimer.Text = "Supprimer"
+        '
+        'btnPrincipal
+        '
+        Me.btnPrincipal.Location = New System.Drawing.Point(377, 10)
+        Me.btnPrincipal.Name = "btnPrincipal"
+        Me.btnPrincipal.Size = New System.Drawing.Size(60, 23)
+        Me.btnPrincipal.TabIndex = 6
+        Me.btnPrincipal.Text = "Principal"
+        '
+        'NumCompte
+        '
+        Me.NumCompte.DataPropertyName = "NumCompte"
+        Me.NumCompte.HeaderText = "Numéro de compte (24 chiffres)"
+        Me.NumCompte.MaxInputLength = 24
+        Me.NumCompte.Name = "NumCompte"
+        '
+        'Principal
+        '
+        Me.Principal.DataPropertyName = "Principal"
+        Me.Principal.HeaderText = "Principal"
+        Me.Principal.Name = "Principal"
         '
         'DialogDonneurOrdre
         '
@@ -84,6 +150,11 @@ Partial Class DialogDonneurOrdre
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.Cancel_Button
         Me.ClientSize = New System.Drawing.Size(449, 269)
+        Me.Controls.Add(Me.txtNumCompte)
+        Me.Controls.Add(Me.btnAjouter)
+        Me.Controls.Add(Me.btnModifier)
+        Me.Controls.Add(Me.btnSupprimer)
+        Me.Controls.Add(Me.btnPrincipal)
         Me.Controls.Add(Me.dgvComptes)
         Me.Controls.Add(Me.TableLayoutPanel1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
@@ -103,6 +174,13 @@ Partial Class DialogDonneurOrdre
     Friend WithEvents OK_Button As System.Windows.Forms.Button
     Friend WithEvents Cancel_Button As System.Windows.Forms.Button
     Friend WithEvents dgvComptes As System.Windows.Forms.DataGridView
+    Friend WithEvents txtNumCompte As System.Windows.Forms.TextBox
+    Friend WithEvents btnAjouter As System.Windows.Forms.Button
+    Friend WithEvents btnModifier As System.Windows.Forms.Button
+    Friend WithEvents btnSupprimer As System.Windows.Forms.Button
+    Friend WithEvents btnPrincipal As System.Windows.Forms.Button
+    Friend WithEvents NumCompte As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Principal As System.Windows.Forms.DataGridViewCheckBoxColumn
     Friend WithEvents NumComptesDonneurBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents NumComptesDonneurTableAdapter As GenerationVirements.DsGestionVirementsTableAdapters.NumComptesDonneurTableAdapter
     Friend WithEvents DsGestionVirements As GenerationVirements.DsGestionVirements
