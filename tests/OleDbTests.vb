@@ -16,24 +16,16 @@ Public Class OleDbTests
         f.Show()
         f.OpenExcel.FileName = classeur
         Dim lignes As DataTable = Nothing
-        Ui.Reponses.Add(Function(d)
-                            ' Once its first analysis is over.
-                            If Not TypeOf d Is Visualiseur OrElse CType(d, Visualiseur).lblNbErreurs.Text = "Erreurs : " Then Return False
-                            lignes = CType(CType(d, Visualiseur).DataBindingSource.DataSource, DataTable).Copy()
-                            d.Close()
-                            Return True
-                        End Function)
-        Ui.Reponses.Add(Function(d)
-                            If Not d.GetType().FullName.Contains("CommonDialog") Then Return False
-                            Ui.Bouton(d, "Open").PerformClick()
-                            Return True
-                        End Function)
-        Ui.Demarrer()
+        ' Once its first analysis is over.
+        Ui.Repondre(Of Visualiseur)(Sub(v)
+                                        lignes = CType(v.DataBindingSource.DataSource, DataTable).Copy()
+                                        v.Close()
+                                    End Sub, Function(v) v.lblNbErreurs.Text <> "Erreurs : ")
+        Ui.ValiderFichier("Open")
         f.btnParcourir.PerformClick()
         Assert.Equal({"Tiers$", "'Feuil 2$'"}, f.cmbSheets.Items.Cast(Of String))
         f.cmbSheets.SelectedIndex = 0
-        f.CmbColumnNomTiers.Text = "NomTiers"
-        f.CmbColumnNumCompte.Text = "NumCompte"
+        Ui.Colonnes(f.GbColonne)
         f.btnSuivant.PerformClick()
         Assert.Equal({"BETA", "GAMMA"}, lignes.Rows.Cast(Of DataRow).Select(Function(r) r("NomTiers")))
         Assert.Equal("007640000032222223334429", lignes.Rows(1)("NumCompte"))

@@ -1,18 +1,35 @@
-''' <summary>Runs the form's message loop as a user's session would, answering message boxes with their default button.</summary>
+''' <summary>Runs the form's message loop as a user's session would: message boxes get their default button, other dialogs the answers given beforehand.</summary>
 Public Module Ui
     Public ReadOnly Messages As New List(Of String)
-    ''' <summary>What the user does in the next dialog that the answer recognises; each answers once.</summary>
-    Public ReadOnly Reponses As New List(Of Func(Of Form, Boolean))
+    Private ReadOnly Reponses As New List(Of Func(Of Form, Action))
     Private WithEvents Minuterie As Timer
+
+    ''' <summary>What the user does in the next open form of type T that meets the condition; each answer is used once.</summary>
+    Public Sub Repondre(Of T As Form)(ByVal action As Action(Of T), Optional ByVal condition As Func(Of T, Boolean) = Nothing)
+        Demarrer()
+        Reponses.Add(Function(f) If(TypeOf f Is T AndAlso (condition Is Nothing OrElse condition(CType(f, T))), Sub() action(CType(f, T)), Nothing))
+    End Sub
+
+    ''' <summary>The file dialog's Open or Save button, on the file name set beforehand.</summary>
+    Public Sub ValiderFichier(ByVal texte As String)
+        Repondre(Of Form)(Sub(d) Bouton(d, texte).PerformClick(), Function(d) d.GetType().FullName.Contains("CommonDialog"))
+    End Sub
 
     Private Sub Minuterie_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Minuterie.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
             If f.GetType().Name.Contains("MessageBox") Then
-                Messages.Add(String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text)))
+                Dim texte As Reflection.FieldInfo = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                Messages.Add(If(texte Is Nothing, f.Text, CStr(texte.GetValue(f))))
                 f.Close()
             ElseIf f.Visible Then
-                Dim r As Func(Of Form, Boolean) = Reponses.FirstOrDefault(Function(p) p(f))
-                If r IsNot Nothing Then Reponses.Remove(r)
+                For Each r As Func(Of Form, Action) In Reponses.ToArray()
+                    Dim action As Action = r(f)
+                    If action IsNot Nothing Then
+                        Reponses.Remove(r)
+                        action()
+                        Exit For
+                    End If
+                Next
             End If
         Next
     End Sub
@@ -25,6 +42,14 @@ Public Module Ui
         Next
         Return Nothing
     End Function
+
+    ''' <summary>Maps each column box CmbColumnX of the group to the file's column X.</summary>
+    Public Sub Colonnes(ByVal groupe As Control)
+        For Each c As Control In groupe.Controls
+            If TypeOf c Is ComboBox AndAlso CType(c, ComboBox).Items.Contains(c.Name.Replace("CmbColumn", "")) Then c.Text = c.Name.Replace("CmbColumn", "")
+            Colonnes(c)
+        Next
+    End Sub
 
     Public Sub Demarrer()
         If Minuterie Is Nothing Then
