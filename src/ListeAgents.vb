@@ -291,5 +291,7 @@ Public Class ListeAgents
     Private Sub AgentsBindingSource_ListChanged(ByVal sender As System.Object, ByVal e As System.ComponentModel.ListChangedEventArgs) Handles AgentsBindingSource.ListChanged
         ' Import also writes this label, so the last writer wins.
         lblNbLigne.Text = AgentsBindingSource.Count
+        ' Mono's grid raises no RowsAdded for the rows of its list.
+        BtnGenerer.Enabled = AgentsBindingSource.Count > 0
     End Sub
 End Class

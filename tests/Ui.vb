@@ -26,7 +26,8 @@ Public Module Ui
                     Dim action As Action = r(f)
                     If action IsNot Nothing Then
                         Reponses.Remove(r)
-                        action()
+                        ' Run from the message loop, not within the timer's tick, so that its own dialogs get answered too.
+                        f.BeginInvoke(action)
                         Exit For
                     End If
                 Next
