@@ -1,4 +1,6 @@
 Public Class OleDbTests
+    Inherits Base
+
     Private ReadOnly classeur As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", "classeur.xls")
 
     <Fact>
@@ -30,5 +32,30 @@ Public Class OleDbTests
         Assert.Equal({"BETA", "GAMMA"}, lignes.Rows.Cast(Of DataRow).Select(Function(r) r("NomTiers")))
         Assert.Equal("007640000032222223334429", lignes.Rows(1)("NumCompte"))
         f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub GenerateurFichierAgentsRemplitLaGrilleDepuisLaFeuilleEtEcritLeFichier()
+        ParametresEtTypes.saveParametres()
+        With GenerationVirements.My.MySettings.Default
+            .SalarieMatricule = "" : .SalarieNom = "" : .SalarieCIN = "" : .SalarieFeuille = ""
+        End With
+        Dim g As New GenerateurFichierAgents
+        g.Show()
+        g.OpenExcel.FileName = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", "agents.xls")
+        Ui.ValiderFichier("Open")
+        g.btnParcourir.PerformClick()
+        g.cmbSheets.SelectedIndex = 0
+        Ui.Colonnes(g.GbColonne)
+        g.btnImporter.PerformClick()
+        g.txtCodeSociete.Text = "AB12"
+        g.ExportSaveFileDialog.InitialDirectory = Dossier
+        Ui.ValiderFichier("Save")
+        g.BtnGenerer.PerformClick()
+        g.Close()
+
+        Dim lignes As String() = File.ReadAllLines(g.ExportSaveFileDialog.FileName)
+        Assert.Equal(2, lignes.Length)
+        Assert.Equal("AB1210002" & ParametresEtTypes.completerTexte("BENNANI AMAL", 30) & ParametresEtTypes.completerTexte("CD5678", 14) & Space(17), lignes(1))
     End Sub
 End Class
