@@ -81,7 +81,7 @@ Namespace DsGestionVirementsTableAdapters
             Return n
         End Function
 
-        ''' <summary>Empties the database table.</summary>
+        ''' <summary>Runs a statement of the adapter's own (Vider, DeleteAll).</summary>
         Protected Function Executer(ByVal sql As String) As Integer
             Using cn As SqliteConnection = Ouvrir(), cmd As SqliteCommand = cn.CreateCommand()
                 cmd.CommandText = sql
