@@ -79,6 +79,69 @@ Partial Public Class DsGestionVirements
         End Function
     End Class
 
+    ''' <summary>The batch row, the same for the three modes.</summary>
+    Public MustInherit Class LotVirementRow
+        Inherits DataRow
+
+        Protected Sub New(ByVal builder As DataRowBuilder)
+            MyBase.New(builder)
+        End Sub
+
+        Public Property ID As Integer
+            Get
+                Return CType(Me("ID"), Integer)
+            End Get
+            Set(ByVal value As Integer)
+                Me("ID") = value
+            End Set
+        End Property
+
+        Public Property DateOrdre As Date
+            Get
+                Return CType(Me("DateOrdre"), Date)
+            End Get
+            Set(ByVal value As Date)
+                Me("DateOrdre") = value
+            End Set
+        End Property
+
+        Public Property Reference As String
+            Get
+                Return CType(Me("Reference"), String)
+            End Get
+            Set(ByVal value As String)
+                Me("Reference") = value
+            End Set
+        End Property
+
+        Public Property Objet As String
+            Get
+                Return CType(Me("Objet"), String)
+            End Get
+            Set(ByVal value As String)
+                Me("Objet") = value
+            End Set
+        End Property
+
+        Public Property NumCompte As String
+            Get
+                Return CType(Me("NumCompte"), String)
+            End Get
+            Set(ByVal value As String)
+                Me("NumCompte") = value
+            End Set
+        End Property
+
+        Public Property NbrVirements As Integer
+            Get
+                Return CType(Me("NbrVirements"), Integer)
+            End Get
+            Set(ByVal value As Integer)
+                Me("NbrVirements") = value
+            End Set
+        End Property
+    End Class
+
     Public Class BanquesDataTable
         Inherits TableTypee(Of BanquesRow)
 
@@ -692,65 +755,11 @@ Partial Public Class DsGestionVirements
     End Class
 
     Public Class LotVirementSalaireRow
-        Inherits DataRow
+        Inherits LotVirementRow
 
         Friend Sub New(ByVal builder As DataRowBuilder)
             MyBase.New(builder)
         End Sub
-
-        Public Property ID As Integer
-            Get
-                Return CType(Me("ID"), Integer)
-            End Get
-            Set(ByVal value As Integer)
-                Me("ID") = value
-            End Set
-        End Property
-
-        Public Property DateOrdre As Date
-            Get
-                Return CType(Me("DateOrdre"), Date)
-            End Get
-            Set(ByVal value As Date)
-                Me("DateOrdre") = value
-            End Set
-        End Property
-
-        Public Property Reference As String
-            Get
-                Return CType(Me("Reference"), String)
-            End Get
-            Set(ByVal value As String)
-                Me("Reference") = value
-            End Set
-        End Property
-
-        Public Property Objet As String
-            Get
-                Return CType(Me("Objet"), String)
-            End Get
-            Set(ByVal value As String)
-                Me("Objet") = value
-            End Set
-        End Property
-
-        Public Property NumCompte As String
-            Get
-                Return CType(Me("NumCompte"), String)
-            End Get
-            Set(ByVal value As String)
-                Me("NumCompte") = value
-            End Set
-        End Property
-
-        Public Property NbrVirements As Integer
-            Get
-                Return CType(Me("NbrVirements"), Integer)
-            End Get
-            Set(ByVal value As Integer)
-                Me("NbrVirements") = value
-            End Set
-        End Property
     End Class
 
     Public Class LotVirementTiersDataTable
@@ -774,65 +783,11 @@ Partial Public Class DsGestionVirements
     End Class
 
     Public Class LotVirementTiersRow
-        Inherits DataRow
+        Inherits LotVirementRow
 
         Friend Sub New(ByVal builder As DataRowBuilder)
             MyBase.New(builder)
         End Sub
-
-        Public Property ID As Integer
-            Get
-                Return CType(Me("ID"), Integer)
-            End Get
-            Set(ByVal value As Integer)
-                Me("ID") = value
-            End Set
-        End Property
-
-        Public Property DateOrdre As Date
-            Get
-                Return CType(Me("DateOrdre"), Date)
-            End Get
-            Set(ByVal value As Date)
-                Me("DateOrdre") = value
-            End Set
-        End Property
-
-        Public Property Reference As String
-            Get
-                Return CType(Me("Reference"), String)
-            End Get
-            Set(ByVal value As String)
-                Me("Reference") = value
-            End Set
-        End Property
-
-        Public Property Objet As String
-            Get
-                Return CType(Me("Objet"), String)
-            End Get
-            Set(ByVal value As String)
-                Me("Objet") = value
-            End Set
-        End Property
-
-        Public Property NumCompte As String
-            Get
-                Return CType(Me("NumCompte"), String)
-            End Get
-            Set(ByVal value As String)
-                Me("NumCompte") = value
-            End Set
-        End Property
-
-        Public Property NbrVirements As Integer
-            Get
-                Return CType(Me("NbrVirements"), Integer)
-            End Get
-            Set(ByVal value As Integer)
-                Me("NbrVirements") = value
-            End Set
-        End Property
     End Class
 
     Public Class LotVirementVcomDataTable
@@ -856,65 +811,11 @@ Partial Public Class DsGestionVirements
     End Class
 
     Public Class LotVirementVcomRow
-        Inherits DataRow
+        Inherits LotVirementRow
 
         Friend Sub New(ByVal builder As DataRowBuilder)
             MyBase.New(builder)
         End Sub
-
-        Public Property ID As Integer
-            Get
-                Return CType(Me("ID"), Integer)
-            End Get
-            Set(ByVal value As Integer)
-                Me("ID") = value
-            End Set
-        End Property
-
-        Public Property DateOrdre As Date
-            Get
-                Return CType(Me("DateOrdre"), Date)
-            End Get
-            Set(ByVal value As Date)
-                Me("DateOrdre") = value
-            End Set
-        End Property
-
-        Public Property Reference As String
-            Get
-                Return CType(Me("Reference"), String)
-            End Get
-            Set(ByVal value As String)
-                Me("Reference") = value
-            End Set
-        End Property
-
-        Public Property Objet As String
-            Get
-                Return CType(Me("Objet"), String)
-            End Get
-            Set(ByVal value As String)
-                Me("Objet") = value
-            End Set
-        End Property
-
-        Public Property NumCompte As String
-            Get
-                Return CType(Me("NumCompte"), String)
-            End Get
-            Set(ByVal value As String)
-                Me("NumCompte") = value
-            End Set
-        End Property
-
-        Public Property NbrVirements As Integer
-            Get
-                Return CType(Me("NbrVirements"), Integer)
-            End Get
-            Set(ByVal value As Integer)
-                Me("NbrVirements") = value
-            End Set
-        End Property
     End Class
 
     Public Class VirementTiersDataTable
