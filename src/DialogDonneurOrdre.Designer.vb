@@ -84,7 +84,6 @@ Partial Class DialogDonneurOrdre
         Me.dgvComptes.AutoGenerateColumns = False
         Me.dgvComptes.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.dgvComptes.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.NumCompte, Me.Principal})
-        Me.dgvComptes.DataSource = Me.NumComptesDonneurBindingSource
         Me.dgvComptes.Location = New System.Drawing.Point(12, 41)
         Me.dgvComptes.Name = "dgvComptes"
         Me.dgvComptes.Size = New System.Drawing.Size(425, 181)

@@ -6,6 +6,8 @@ Public Class DialogDonneurOrdre
 
     Private Sub DialogDonneurOrdre_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         NumComptesDonneurBindingSource.DataSource = DsGestionVirements.NumComptesDonneur
+        ' Bound only now: under Mono, a grid bound before its BindingSource has a source shows blank cells.
+        dgvComptes.DataSource = NumComptesDonneurBindingSource
     End Sub
 
     ''' <summary>A 24-digit account whose RIB key is right, else a message and False.</summary>

@@ -76,9 +76,8 @@ Public Class ImporterAgents
     End Sub
 
     Private Sub btnSuivant_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSuivant.Click
-        ' Only rows are cleared. The columns survive a second click, which is why each Add below
-        ' is guarded by Contains.
-        dtRes.Clear()
+        ' A new table each click: the earlier viewer's grid may have left a pending new row in the old one under Mono.
+        dtRes = New DataTable
         Dim dlgRes As MsgBoxResult
 
         ' dans cette partie, on crée la structure de la table des résultats temporaires

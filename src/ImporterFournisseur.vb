@@ -23,11 +23,11 @@ Public Class ImporterFournisseur
 
             If extension.Equals(".xls", StringComparison.CurrentCultureIgnoreCase) Then
                 Dim feuilles() As String = GetExcelSheetNames(OpenExcel.FileName)
-                cmbSheets.Items.AddRange(feuilles)
                 If feuilles Is Nothing Then
                     MsgBox("Impossible de chercher les feilles.")
                     Return
                 ElseIf feuilles.Length > 0 Then
+                    cmbSheets.Items.AddRange(feuilles)
                     ActiverControles(GbClasseur)
                     ' On a DropDownList combo this selects the saved sheet only if it is among the
                     ' items. That selection fires cmbSheets_SelectedIndexChanged, which fills the
@@ -88,10 +88,9 @@ Public Class ImporterFournisseur
     End Sub
 
     Private Sub btnSuivant_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSuivant.Click
-        ' Columns are dropped and re-added on every click, so a repeated import starts from an
-        ' empty table with the same 22 columns in elts order.
-        dtRes.Columns.Clear()
-        dtRes.Clear()
+        ' A new table each click, so a repeated import starts from an empty table with the same
+        ' 22 columns in elts order, without a new row pending from the earlier viewer under Mono.
+        dtRes = New DataTable
         dtRes.Columns.Add("NomFournisseur", Type.GetType("System.String"))
         dtRes.Columns.Add("IDNational", Type.GetType("System.String"))
         dtRes.Columns.Add("NumCompte", Type.GetType("System.String"))

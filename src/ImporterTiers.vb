@@ -90,9 +90,8 @@ Public Class ImporterTiers
     End Sub
 
     Private Sub btnSuivant_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSuivant.Click
-        ' Columns and rows are cleared so a second click after Cancel does not add them twice.
-        dtRes.Columns.Clear()
-        dtRes.Clear()
+        ' A new table each click: the earlier viewer's grid may have left a pending new row in the old one under Mono.
+        dtRes = New DataTable
 
         dtRes.Columns.Add("NomTiers", System.Type.GetType("System.String"))
         dtRes.Columns.Add("IdNational", System.Type.GetType("System.String"))
@@ -133,7 +132,7 @@ Public Class ImporterTiers
                         nomtiers = SansAccent(ligne(CmbColumnNomTiers.SelectedIndex)).ToString.Trim(" ")
 
                         If Not String.IsNullOrEmpty(CmbColumnIdNational.Text) Then
-                            nid = SansAccent(ligne(CmbColumnIdNational.SelectedIndex).ToString.Trim(" "))
+                            nid = SansAccent(ligne(CmbColumnIdNational.SelectedIndex - 1).ToString.Trim(" "))
                         Else
                             nid = ""
                         End If

@@ -167,7 +167,8 @@ Public Class ListeFournisseurs
     End Sub
 
     Private Sub BtnAjouter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAjouter.Click
-        FournisseurBindingSource.AddNew()
+        ' Mono's AddNew leaves Position on the row that was current, so the new row is made current.
+        FournisseurBindingSource.Position = FournisseurBindingSource.IndexOf(FournisseurBindingSource.AddNew())
         ' AddNew has already added the row, so the count includes it. With 3 suppliers, the new
         ' one is numbered 4.
         CmbNumFournisseur.Text = CmbNumFournisseur.Items.Count

@@ -60,6 +60,8 @@ Public Class ListeSalaries
         ' Without them, Update would not send the last changes.
         Me.Validate()
         Me.SalarieBindingSource.EndEdit()
+        ' Mono's grid keeps a blank row for each AddNew and commit; a reset redraws it from the list.
+        Me.SalarieBindingSource.ResetBindings(False)
         Try
             Me.SalarieTableAdapter.Update(Me.DsGestionVirements.Salarie)
         Catch ex
@@ -79,7 +81,8 @@ Public Class ListeSalaries
     End Sub
 
     Private Sub BtnAjouter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAjouter.Click
-        Me.SalarieBindingSource.AddNew()
+        ' Mono's AddNew leaves Position on the row that was current, so the new row is made current.
+        Me.SalarieBindingSource.Position = SalarieBindingSource.IndexOf(SalarieBindingSource.AddNew())
         NumSalarieComboBox.Text = SalarieBindingSource.Count
         ' Count already includes the row just added, so with 5 rows the new one gets NumSalarie 6.
         SalarieBindingSource.Current("NumSalarie") = SalarieBindingSource.Count

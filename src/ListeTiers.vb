@@ -59,6 +59,8 @@ Public Class ListeTiers
         ' before Update sends changes to the database.
         Me.Validate()
         TiersBindingSource.EndEdit()
+        ' Mono's grid keeps a blank row for each AddNew and commit; a reset redraws it from the list.
+        TiersBindingSource.ResetBindings(False)
         TiersTableAdapter.Update(DsGestionVirements.Tiers)
     End Sub
 
@@ -72,7 +74,8 @@ Public Class ListeTiers
 
    'click on the add new Tier Button
     Private Sub BtnAjouter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAjouter.Click
-        TiersBindingSource.AddNew()
+        ' Mono's AddNew leaves Position on the row that was current, so the new row is made current.
+        TiersBindingSource.Position = TiersBindingSource.IndexOf(TiersBindingSource.AddNew())
         NumTiersComboBox.Text = TiersBindingSource.Count
         ' Count already includes the row just added. With 4 payees, the new one gets NumTiers 5.
         ' This relies on deletions keeping the numbers consecutive from 1.

@@ -18,6 +18,8 @@ Public Class FournisseursTests
         d.txtNumCompte.Text = "011780000012345678901296"
         d.btnAjouter.PerformClick()
         d.btnPrincipal.PerformClick()
+        Assert.Equal({"011780000021111112223356", "011780000012345678901296"}, d.dgvComptes.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value))
+        Assert.Equal({False, True}, d.dgvComptes.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value))
         d.OK_Button.PerformClick()
 
         Assert.Equal("011780000012345678901296", New QueriesTableAdapter().GetNumCompteDonneur())
@@ -55,5 +57,16 @@ Public Class FournisseursTests
         Assert.Equal(2, lignes.Length)
         Assert.StartsWith("00001;234567;IDALPHA;ALPHA;IDALPHA;", lignes(0))
         Assert.Contains(";007640000032222223334429;;;", lignes(1))
+    End Sub
+    <Fact>
+    Public Sub ImporterUnFichierQuiNEstPasUnClasseurLeDit()
+        Dim f As New ImporterFournisseur With {.DsGestionVirements = New DsGestionVirements}
+        f.Show()
+        f.OpenExcel.FileName = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", "pasunclasseur.xls")
+        Ui.ValiderFichier("Open")
+        f.btnParcourir.PerformClick()
+        Ui.Attendre(Function() Ui.Messages.Contains("Impossible de chercher les feilles."))
+        Assert.Equal(0, f.cmbSheets.Items.Count)
+        f.Close()
     End Sub
 End Class

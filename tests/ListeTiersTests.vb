@@ -17,19 +17,51 @@ Public Class ListeTiersTests
     End Sub
 
     <Fact>
-    Public Sub AjouteUnPayeQuiRevientDeLaBaseAvecSonId()
+    Public Sub AjouteDeuxPayesQuiReviennentDeLaBaseAvecLeurId()
         Dim f As New ListeTiers With {.DsGestionVirements = New DsGestionVirements}
         f.Show()
         f.BtnAjouter.PerformClick()
         Saisir(f, "ALPHA", "011780000012345678901296")
         f.OK_Button.PerformClick()
+        f.BtnAjouter.PerformClick()
+        Saisir(f, "BETA", "011780000021111112223356")
+        f.OK_Button.PerformClick()
+        Assert.Equal(2, f.DataGridView1.Rows.Count)
         f.Close()
 
         Dim ds As New DsGestionVirements
-        Assert.Equal(1, New TiersTableAdapter().Fill(ds.Tiers))
+        Assert.Equal(2, New TiersTableAdapter().Fill(ds.Tiers))
         Assert.True(ds.Tiers(0).ID > 0)
-        Assert.Equal("ALPHA", ds.Tiers(0).NomTiers)
-        Assert.Equal(1, ds.Tiers(0).NumTiers)
-        Assert.Equal("011780000012345678901296", ds.Tiers(0).NumCompte)
+        Assert.Equal({"ALPHA", "BETA"}, ds.Tiers.Rows.Cast(Of DsGestionVirements.TiersRow).Select(Function(t) t.NomTiers))
+        Assert.Equal({1, 2}, ds.Tiers.Rows.Cast(Of DsGestionVirements.TiersRow).Select(Function(t) t.NumTiers))
+        Assert.Equal("011780000021111112223356", ds.Tiers(1).NumCompte)
+    End Sub
+    <Fact>
+    Public Sub ImporteDeuxFoisUnCsvEnGardantLIdNational()
+        ParametresEtTypes.saveParametres()
+        Dim f As New ListeTiers With {.DsGestionVirements = New DsGestionVirements}
+        f.Show()
+        Dim erreurs As New List(Of String)
+        For Each fois As Integer In {1, 2}
+            GenerationVirements.My.MyProject.Forms.ImporterTiers.OpenExcel.FileName = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", "virementstiers.csv")
+            Ui.Repondre(Of ImporterTiers)(Sub(i)
+                                              i.btnParcourir.PerformClick()
+                                              Ui.Colonnes(i.GbColonne)
+                                              i.btnSuivant.PerformClick()
+                                              i.Close()
+                                          End Sub)
+            Ui.ValiderFichier("Open")
+            Ui.Repondre(Of Visualiseur)(Sub(v)
+                                            erreurs.Add(v.lblNbErreurs.Text)
+                                            If v.btnImporter.Enabled Then v.btnImporter.PerformClick() Else v.Close()
+                                        End Sub, Function(v) v.lblNbErreurs.Text <> "Erreurs : ")
+            f.btnImporter.PerformClick()
+        Next
+        f.Close()
+
+        Assert.Equal({"Erreurs : 0", "Erreurs : 0"}, erreurs)
+        Dim ds As New DsGestionVirements
+        Assert.Equal(6, New TiersTableAdapter().Fill(ds.Tiers))
+        Assert.Equal({"A1", "B1"}, ds.Tiers.Rows.Cast(Of DsGestionVirements.TiersRow).Take(2).Select(Function(t) t.IdNational))
     End Sub
 End Class
