@@ -76,8 +76,9 @@ Public Class ImporterAgents
     End Sub
 
     Private Sub btnSuivant_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSuivant.Click
-        ' A new table each click: the earlier viewer's grid may have left a pending new row in the old one under Mono.
-        dtRes = New DataTable
+        ' Only rows are cleared. The columns survive a second click, which is why each Add below
+        ' is guarded by Contains.
+        dtRes.Clear()
         Dim dlgRes As MsgBoxResult
 
         ' dans cette partie, on crée la structure de la table des résultats temporaires
@@ -246,7 +247,8 @@ Public Class ImporterAgents
         End If
     End Sub
 
-    Private Sub Column_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbColumnCodeOp.SelectedIndexChanged, CmbColumnCIN.SelectedIndexChanged, CmbColumnMatricule.SelectedIndexChanged, CmbColumnNom.SelectedIndexChanged, CmbColumnPrenom.SelectedIndexChanged, CmbColumnMontant.SelectedIndexChanged
+    Private Sub Column_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbColumnCodeOp.SelectedIndexChanged, CmbColumnCIN.SelectedIndexChanged, CmbColumnMatricule.SelectedIndexChanged, CmbColumnNom.SelectedIndexChanged, CmbColumnPrenom.SelectedIndexChanged, CmbColumnMontant.SelectedIndexChanged, _
+        CmbColumnMail.SelectedIndexChanged, CmbColumnDateNaissance.SelectedIndexChanged, CmbColumnLieuNaissance.SelectedIndexChanged, CmbColumnNationalite.SelectedIndexChanged, CmbColumnAdresse.SelectedIndexChanged, CmbColumnTel.SelectedIndexChanged, CmbColumnFonction.SelectedIndexChanged
         Dim btnActive As Boolean = True
         For Each ctl As Control In GbColonne.Controls
             If TypeOf ctl Is ComboBox Then

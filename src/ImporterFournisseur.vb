@@ -88,9 +88,10 @@ Public Class ImporterFournisseur
     End Sub
 
     Private Sub btnSuivant_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSuivant.Click
-        ' A new table each click, so a repeated import starts from an empty table with the same
-        ' 22 columns in elts order, without a new row pending from the earlier viewer under Mono.
-        dtRes = New DataTable
+        ' Columns are dropped and re-added on every click, so a repeated import starts from an
+        ' empty table with the same 22 columns in elts order.
+        dtRes.Columns.Clear()
+        dtRes.Clear()
         dtRes.Columns.Add("NomFournisseur", Type.GetType("System.String"))
         dtRes.Columns.Add("IDNational", Type.GetType("System.String"))
         dtRes.Columns.Add("NumCompte", Type.GetType("System.String"))

@@ -129,8 +129,9 @@ Public Class ImporterSalaries
     ''' <param name="e"></param>
     Private Sub btnSuivant_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSuivant.Click
 
-        ' A new table each click: the earlier viewer's grid may have left a pending new row in the old one under Mono.
-        dtRes = New DataTable
+        ' dtRes is reused across clicks. Clear removes only the rows, so each column is added on
+        ' the first click only.
+        dtRes.Clear()
         If Not dtRes.Columns.Contains("NomEtPrenom") Then dtRes.Columns.Add("NomEtPrenom", Type.GetType("System.String"))
         If Not dtRes.Columns.Contains("CIN") Then dtRes.Columns.Add("CIN", Type.GetType("System.String"))
         If Not dtRes.Columns.Contains("Matricule") Then dtRes.Columns.Add("Matricule", Type.GetType("System.String"))

@@ -90,8 +90,9 @@ Public Class ImporterTiers
     End Sub
 
     Private Sub btnSuivant_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSuivant.Click
-        ' A new table each click: the earlier viewer's grid may have left a pending new row in the old one under Mono.
-        dtRes = New DataTable
+        ' Columns and rows are cleared so a second click after Cancel does not add them twice.
+        dtRes.Columns.Clear()
+        dtRes.Clear()
 
         dtRes.Columns.Add("NomTiers", System.Type.GetType("System.String"))
         dtRes.Columns.Add("IdNational", System.Type.GetType("System.String"))

@@ -473,6 +473,7 @@ Partial Class ListeAgents
         '
         'dgv
         '
+        Me.dgv.AllowUserToAddRows = False
         Me.dgv.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)

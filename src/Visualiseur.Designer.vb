@@ -42,6 +42,7 @@ Partial Class Visualiseur
         '
         'dgvData
         '
+        Me.dgvData.AllowUserToAddRows = False
         Me.dgvData.AllowUserToResizeRows = False
         Me.dgvData.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left) _

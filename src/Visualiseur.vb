@@ -71,9 +71,9 @@ Public Class Visualiseur
             Me.listErreurs.Clear()
             With Me.dgvData.Rows
                 Me.prepareProgression()
-                ' Stops at Count - 2 to leave out the last row, which is the grid's placeholder
-                ' row for new entries. With no data rows the loop does not run.
-                For i As Integer = 0 To .Count - 2
+                ' Every row is data: the grid has no placeholder row for new entries, since Mono
+                ' saves blank rows from it. With no data rows the loop does not run.
+                For i As Integer = 0 To .Count - 1
                     Me.updateProgresse(i)
                     cell = .Item(i).Cells("NomTiers")
                     Me.VerifierNomTiers(cell)
@@ -133,7 +133,7 @@ Public Class Visualiseur
             Me.listErreurs.Clear()
             With Me.dgvData.Rows
                 Me.prepareProgression()
-                For i As Integer = 0 To .Count - 2
+                For i As Integer = 0 To .Count - 1
                     Me.updateProgresse(i)
                     cell = .Item(i).Cells("NomFournisseur")
                     Me.VerifierNomFournisseur(cell)
@@ -411,7 +411,7 @@ Public Class Visualiseur
             Me.listErreurs.Clear()
             With Me.dgvData.Rows
                 Me.prepareProgression()
-                For i As Integer = 0 To .Count - 2
+                For i As Integer = 0 To .Count - 1
                     Me.updateProgresse(i)
                     cell = .Item(i).Cells("NomEtPrenom")
                     Me.VerifierNomEtPrenom(cell)
@@ -450,7 +450,7 @@ Public Class Visualiseur
             Me.listErreurs.Clear()
             With Me.dgvData.Rows
                 Me.prepareProgression()
-                For i As Integer = 0 To .Count - 2
+                For i As Integer = 0 To .Count - 1
                     Me.updateProgresse(i)
                     cell = .Item(i).Cells("Matricule")
                     Me.VerifierMatricule(cell)

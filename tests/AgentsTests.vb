@@ -4,29 +4,45 @@ Public Class AgentsTests
     <Fact>
     Public Sub ImportDesAgentsPuisFichierDesCartesPrepayees()
         ParametresEtTypes.saveParametres()
+        ' No file yet today, whatever an earlier test or run left in the loaded parameters.
+        ParametresEtTypes.SetTexteParametre("RefFichier", "")
         Dim l As New ListeAgents
         l.Show()
-        GenerationVirements.My.MyProject.Forms.ImporterAgents.OpenExcel.FileName = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", "agents.csv")
-        Ui.Repondre(Of ImporterAgents)(Sub(i)
-                                           i.btnParcourir.PerformClick()
-                                           Ui.Colonnes(i.GbColonne)
-                                           i.btnSuivant.PerformClick()
-                                       End Sub)
-        Ui.ValiderFichier("Open")
         Dim erreur As String = Nothing, importable As Boolean = True
-        Ui.Repondre(Of Visualiseur)(Sub(v)
-                                        erreur = v.dgvData.Rows(1).Cells("Montant").ErrorText
-                                        importable = v.btnImporter.Enabled
-                                        v.dgvData.Rows(1).Cells("Montant").Value = "150.5"
-                                        v.btnAnalyser.PerformClick()
-                                        Ui.Attendre(Function() v.btnImporter.Enabled)
-                                        v.btnImporter.PerformClick()
-                                    End Sub, Function(v) v.lblNbErreurs.Text <> "Erreurs : ")
-        l.btnImporter.PerformClick()
-        Assert.Equal("Veuillez renseigner un montant pour le rechargement", erreur)
-        Assert.False(importable)
-        Assert.Equal(3, l.DsGestionVirements.Agents.Count)
+        For Each fois As Integer In {1, 2}
+            GenerationVirements.My.MyProject.Forms.ImporterAgents.OpenExcel.FileName = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", "agents.csv")
+            Ui.Repondre(Of ImporterAgents)(Sub(i)
+                                               i.btnParcourir.PerformClick()
+                                               ' In screen order, row by row: Nationalite is the last one required.
+                                               For Each c As ComboBox In i.GbColonne.Controls.OfType(Of ComboBox).OrderBy(Function(x) x.Top * 1000 + x.Left)
+                                                   c.Text = c.Name.Replace("CmbColumn", "")
+                                               Next
+                                               i.btnSuivant.PerformClick()
+                                               i.Close()
+                                           End Sub)
+            Ui.ValiderFichier("Open")
+            Ui.Repondre(Of Visualiseur)(Sub(v)
+                                            erreur = v.dgvData.Rows(1).Cells("Montant").ErrorText & v.lblNbErreurs.Text
+                                            importable = v.btnImporter.Enabled
+                                            v.dgvData.Rows(1).Cells("Montant").Value = "150.5"
+                                            v.btnAnalyser.PerformClick()
+                                            Ui.Attendre(Function() v.btnImporter.Enabled OrElse v.lblNbErreurs.Text <> "Erreurs : 1")
+                                            If v.btnImporter.Enabled Then v.btnImporter.PerformClick() Else v.Close()
+                                        End Sub, Function(v) v.lblNbErreurs.Text <> "Erreurs : ")
+            l.btnImporter.PerformClick()
+            Assert.Equal("Veuillez renseigner un montant pour le rechargementErreurs : 1", erreur)
+            Assert.False(importable)
+        Next
+        Assert.Equal(6, l.DsGestionVirements.Agents.Count)
         Assert.True(l.BtnGenerer.Enabled, l.dgv.Rows.Count & " lignes")
+
+        ' The user sets the first agent's amount in the list.
+        l.dgv.CurrentCell = l.dgv.Rows(0).Cells("Montant")
+        l.dgv.BeginEdit(True)
+        l.dgv.EditingControl.Text = "75.25"
+        l.dgv.EndEdit()
+        l.dgv.CurrentCell = l.dgv.Rows(5).Cells("Montant")
+        Assert.Equal("6", l.lblNbLigne.Text)
 
         l.txtCodeSociete.Text = "AB12"
         l.ExportSaveFileDialog.InitialDirectory = Dossier
@@ -38,10 +54,11 @@ Public Class AgentsTests
             Dim lignes As String() = File.ReadAllLines(l.ExportSaveFileDialog.FileName)
             File.Delete(l.ExportSaveFileDialog.FileName)
             Assert.Equal("11" & jour & numero & "AB12", lignes(0))
-            Assert.Equal(5, lignes.Length)
+            Assert.Equal(8, lignes.Length)
+            Assert.EndsWith("C0000000000007525", lignes(1))
             Assert.StartsWith("2210002BENNANI", lignes(2))
-            Assert.EndsWith("R0000000000015050", lignes(2))
-            Assert.Equal("990003" & "0000000000015050", lignes(4))
+            Assert.EndsWith("R0000000000015050", lignes(5))
+            Assert.Equal("990006" & "0000000000037625", lignes(7))
         Next
         l.Close()
     End Sub
