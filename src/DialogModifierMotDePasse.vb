@@ -30,7 +30,9 @@ Public Class DialogModifierMotDePasse
         ' OK, so the lines below must run after it to lock the dialog again.
         ckBMotDePassDefinie.Checked =  My.Settings.MotDePasseDefinie
         txtPassActuel.Enabled = True
+        txtPassActuel.Text = ""
         Button1.Enabled = True
+        ckBMotDePassDefinie.Enabled = False
         txtNouveauPass.Enabled = False
         txtConfirmerPass.Enabled = False
         OK_Button.Enabled = False

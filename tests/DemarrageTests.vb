@@ -39,4 +39,25 @@ Public Class DemarrageTests
         Assert.IsType(Of PageAccueil)(premiere)
         Assert.Equal(modeOuverture.VirementSalaire, ParametresEtTypes.ModeVirement)
     End Sub
+    <Fact>
+    Public Sub MotDePasseSeVerrouilleAChaqueOuverture()
+        reglages.MotDePasse = ParametresEtTypes.GenerateHash("")
+        reglages.MotDePasseDefinie = True
+        Dim d As New DialogModifierMotDePasse
+        Dim deverrouille As Boolean, etat As String = Nothing
+        Ui.Repondre(Of DialogModifierMotDePasse)(Sub(x)
+                                                     x.Button1.PerformClick()
+                                                     deverrouille = x.ckBMotDePassDefinie.Enabled
+                                                     x.txtPassActuel.Text = "deja tape"
+                                                     x.Cancel_Button.PerformClick()
+                                                 End Sub)
+        d.ShowDialog()
+        Ui.Repondre(Of DialogModifierMotDePasse)(Sub(x)
+                                                     etat = x.ckBMotDePassDefinie.Enabled & "|" & x.txtPassActuel.Text & "|" & x.txtNouveauPass.Enabled & "|" & x.OK_Button.Enabled
+                                                     x.Cancel_Button.PerformClick()
+                                                 End Sub)
+        d.ShowDialog()
+        Assert.True(deverrouille)
+        Assert.Equal("False||False|False", etat)
+    End Sub
 End Class
