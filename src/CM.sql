@@ -10,6 +10,6 @@ CREATE TABLE NumComptesDonneur (ID INTEGER PRIMARY KEY AUTOINCREMENT, NumCompte 
 CREATE TABLE LotVirementSalaire (ID INTEGER PRIMARY KEY AUTOINCREMENT, DateOrdre DATETIME, Reference TEXT, Objet TEXT, NumCompte TEXT, NbrVirements INTEGER);
 CREATE TABLE LotVirementTiers (ID INTEGER PRIMARY KEY AUTOINCREMENT, DateOrdre DATETIME, Reference TEXT, Objet TEXT, NumCompte TEXT, NbrVirements INTEGER);
 CREATE TABLE LotVirementVcom (ID INTEGER PRIMARY KEY AUTOINCREMENT, DateOrdre DATETIME, Reference TEXT, Objet TEXT, NumCompte TEXT, NbrVirements INTEGER);
-CREATE TABLE VirementTiers (ID INTEGER PRIMARY KEY AUTOINCREMENT, IDLot INTEGER, NumVirement INTEGER, IDTiers INTEGER, Montant REAL, NumRemise TEXT, ReferenceInterne TEXT, DateEcheance DATETIME);
-CREATE TABLE VirementVCOM (ID INTEGER PRIMARY KEY AUTOINCREMENT, IDLot INTEGER, NumVirement INTEGER, IDFournisseur INTEGER, Montant REAL, DateEcheance DATETIME, NumRemise TEXT, ReferenceInterne TEXT, ReferenceCommerciale TEXT);
-CREATE TABLE VirementSalarie (ID INTEGER PRIMARY KEY AUTOINCREMENT, IDLot INTEGER, NumVirement INTEGER, IDSalarie INTEGER, Montant REAL, NumRemise TEXT, ReferenceInterne TEXT, ReferenceCommerciale TEXT);
+CREATE TABLE VirementTiers (ID INTEGER PRIMARY KEY AUTOINCREMENT, IDLot INTEGER, NumVirement INTEGER, IDTiers INTEGER, Montant DOUBLE, NumRemise TEXT, ReferenceInterne TEXT, DateEcheance DATETIME);
+CREATE TABLE VirementVCOM (ID INTEGER PRIMARY KEY AUTOINCREMENT, IDLot INTEGER, NumVirement INTEGER, IDFournisseur INTEGER, Montant DOUBLE, DateEcheance DATETIME, NumRemise TEXT, ReferenceInterne TEXT, ReferenceCommerciale TEXT);
+CREATE TABLE VirementSalarie (ID INTEGER PRIMARY KEY AUTOINCREMENT, IDLot INTEGER, NumVirement INTEGER, IDSalarie INTEGER, Montant DOUBLE, NumRemise TEXT, ReferenceInterne TEXT, ReferenceCommerciale TEXT);

@@ -274,7 +274,7 @@ Module ParametresEtTypes
                     Exit Do
                 ElseIf v >= 60 Then ' between 60 and 79.
                     u1 = CInt(v / 10)
-                    s = s & "soixante "
+                    s = s & "soixante"
                     If v = 61 Then
                         s = s & "-et-un "
                     ElseIf v = 71 Then
@@ -282,6 +282,8 @@ Module ParametresEtTypes
                     ElseIf v > 61 Then
                         u1 = v - 60
                         s = s & ("-" & u(u1) & " ")
+                    Else
+                        s = s & " "
                     End If
                     Exit Do
                 ElseIf v >= 20 Then ' between 20 and 59.

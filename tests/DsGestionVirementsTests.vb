@@ -12,7 +12,8 @@ Public Class DsGestionVirementsTests
         Dim lot As DsGestionVirements.LotVirementTiersRow = ds.LotVirementTiers.NewLotVirementTiersRow
         lot.DateOrdre = #1/2/2026# : lot.Reference = "R1" : lot.Objet = "O" : lot.NumCompte = "C" : lot.NbrVirements = 1
         ds.LotVirementTiers.AddLotVirementTiersRow(lot)
-        ds.VirementTiers.AddVirementTiersRow(lot, 1, tiers, 12.5, "001", "RI", #3/4/2026#)
+        ds.VirementTiers.AddVirementTiersRow(lot, 1, tiers, 300000.07, "001", "RI", #3/4/2026#)
+        ds.VirementTiers.AddVirementTiersRow(lot, 2, tiers, 1.0, "002", "RI", #3/4/2026#)
 
         Call New TiersTableAdapter().Update(ds.Tiers)
         Call New LotVirementTiersTableAdapter().Update(ds.LotVirementTiers)
@@ -27,7 +28,9 @@ Public Class DsGestionVirementsTests
         Call New VirementTiersTableAdapter().Fill(relu.VirementTiers)
         Assert.Equal("ALPHA", relu.Tiers.FindByID(tiers.ID).NomTiers)
         Assert.Equal(#3/4/2026#, relu.VirementTiers(0).DateEcheance)
-        Assert.Equal(12.5, relu.VirementTiers(0).Montant)
+        ' To the cent, as the order adds them up.
+        Assert.Equal(300000.07, relu.VirementTiers(0).Montant)
+        Assert.Equal(300001.07, Math.Round(relu.VirementTiers(0).Montant + relu.VirementTiers(1).Montant, 2))
         Assert.Equal(tiers.ID, relu.VirementTiers(0).IDTiers)
 
         relu.VirementTiers(0).Montant = 20

@@ -26,6 +26,8 @@ Public Class ParametresEtTypesTests
         Assert.Equal("deux mille cinq cents Dirham(s) et vingt-cinq centime(s)", ParametresEtTypes.GetNomNombreGeneral("2500.25"))
         Assert.Equal("un million trente-et-un Dirham(s) ", ParametresEtTypes.GetNomNombreGeneral("1000031"))
         Assert.Equal("", ParametresEtTypes.GetNomNombreGeneral("0"))
+        Assert.Equal("soixante-quinze Dirham(s) et soixante-et-onze centime(s)", ParametresEtTypes.GetNomNombreGeneral("75.71"))
+        Assert.Equal("soixante Dirham(s) ", ParametresEtTypes.GetNomNombreGeneral("60"))
     End Sub
 
     <Fact>
