@@ -160,6 +160,10 @@ Public Class ListeFournisseurs
     End Sub
 
     Private Sub ListeFournisseurs_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Under Mono, controls anchored to None in a group box move up and left on each of its layout passes, so the supplier's fields keep Top, Left.
+        For Each champ As Control In GbFournisseur.Controls
+            champ.Anchor = AnchorStyles.Top Or AnchorStyles.Left
+        Next
         modeConsultation()
         Me.VilleBindingSource.DataSource = Me.DsGestionVirements.Ville
         Me.BanquesBindingSource.DataSource = Me.DsGestionVirements.Banques

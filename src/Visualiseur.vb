@@ -685,9 +685,9 @@ Public Class Visualiseur
     End Function
 
     ''' <summary>
-    ''' Called at the start of each analysis and each import. Maximum is the full row count
-    ''' including the placeholder row, so the bar stops just short of the end. With 11 rows the last
-    ''' index reported is 9, shown as 82%. The grid and the analyse button stay disabled until
+    ''' Called at the start of each analysis and each import. Maximum is the grid's row count (it has
+    ''' no placeholder row), so the bar stops just short of the end. With 11 rows the last index
+    ''' reported is 10, shown as 91%. The grid and the analyse button stay disabled until
     ''' finProgression runs.
     ''' </summary>
     Private Sub prepareProgression()

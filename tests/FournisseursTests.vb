@@ -60,6 +60,7 @@ Public Class FournisseursTests
     End Sub
     <Fact>
     Public Sub ImporterUnFichierQuiNEstPasUnClasseurLeDit()
+        ParametresEtTypes.saveParametres()
         Dim f As New ImporterFournisseur With {.DsGestionVirements = New DsGestionVirements}
         f.Show()
         f.OpenExcel.FileName = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", "pasunclasseur.xls")
@@ -67,6 +68,22 @@ Public Class FournisseursTests
         f.btnParcourir.PerformClick()
         Ui.Attendre(Function() Ui.Messages.Contains("Impossible de chercher les feilles."))
         Assert.Equal(0, f.cmbSheets.Items.Count)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub LesChampsDuFournisseurRestentEnPlaceApresLeMessageDeValider()
+        Dim f As New ListeFournisseurs With {.DsGestionVirements = New DsGestionVirements}
+        f.Show()
+        Ui.Demarrer()
+        Dim champs As Control() = f.GbFournisseur.Controls.Cast(Of Control).ToArray()
+        Dim avant As Drawing.Point() = champs.Select(Function(c) c.Location).ToArray()
+        f.BtnAjouter.PerformClick()
+        f.NomFournisseurTextBox.Text = "ALPHA"
+        f.OK_Button.PerformClick()
+        Application.DoEvents()
+        Assert.Contains(Ui.Messages, Function(m) m.Contains("obligatoire"))
+        Assert.Equal(avant, champs.Select(Function(c) c.Location))
         f.Close()
     End Sub
 End Class
