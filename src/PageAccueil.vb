@@ -197,8 +197,13 @@ Public Class PageAccueil
 
     Private Sub btnGuide_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles btnGuide.LinkClicked
         ' The guide opens with whatever program is associated with PDF files. The file must sit in
-        ' the application folder.
-        Process.Start(My.Application.Info.DirectoryPath & "\Guide Utilisateur moulinette.pdf")
+        ' the application folder. Mono's shell execute fails for a document on Linux, so there
+        ' xdg-open gets the guide's full path.
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            Process.Start("xdg-open", """" & IO.Path.Combine(My.Application.Info.DirectoryPath, "Guide Utilisateur moulinette.pdf") & """")
+        Else
+            Process.Start(My.Application.Info.DirectoryPath & "\Guide Utilisateur moulinette.pdf")
+        End If
     End Sub
 
     Private Sub GenererFichierAgentToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles GenererFichierAgentToolStripMenuItem.Click

@@ -29,4 +29,16 @@ Public Class ReferencesTests
         Assert.Equal("RABAT", ensuite.DsGestionVirements.Ville(0).NomVille)
         ensuite.Close()
     End Sub
+
+    <Fact>
+    Public Sub GuideUtilisateurSOuvreDansLeVisualiseur()
+        Dim accueil As New PageAccueil
+        accueil.Show()
+        GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(accueil.btnGuide, {New LinkLabelLinkClickedEventArgs(accueil.btnGuide.Links(0))})
+        Ui.Attendre(Function() Process.GetProcessesByName("mupdf-x11").Any())
+        For Each visualiseur As Process In Process.GetProcessesByName("mupdf-x11")
+            visualiseur.Kill()
+        Next
+        accueil.Close()
+    End Sub
 End Class
