@@ -26,13 +26,13 @@ Public Class ChercherSalarie
     End Sub
 
     Private Sub txtCherche_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCherche.TextChanged
-        ' Doubling single quotes stops names with an apostrophe from breaking the filter
-        ' expression.
-        Dim motif As String = Replace(Me.txtCherche.Text, "'", "''")
+        ' Brackets make [, ], * and % literal in the LIKE pattern, and doubling single quotes
+        ' stops names with an apostrophe from breaking the filter expression.
+        Dim motif As String = Replace(System.Text.RegularExpressions.Regex.Replace(Me.txtCherche.Text, "[\[\]\*%]", "[$0]"), "'", "''")
         Me.SalarieBindingSource.Filter = "NomEtPrenom Like '%" & motif & "%'"
     End Sub
 
-    Private Sub SalarieDataGridView_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles SalarieDataGridView.CellDoubleClick, SalarieDataGridView.CellDoubleClick
+    Private Sub SalarieDataGridView_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles SalarieDataGridView.CellDoubleClick
         ' RowIndex -1 is the column header, so double-clicking it does not pick a row.
         If Me.SalarieDataGridView.SelectedRows.Count = 1 And e.RowIndex > -1 Then
             OK_Button_Click(sender, e)
@@ -41,7 +41,12 @@ Public Class ChercherSalarie
 
     Private Sub SalarieDataGridView_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles SalarieDataGridView.KeyPress
         If Not Me.IsInputKey(Asc(e.KeyChar)) Then
-            Me.txtCherche.Text &= e.KeyChar
+            ' Backspace erases the last character; other control characters are not typed.
+            If e.KeyChar = ControlChars.Back AndAlso Me.txtCherche.TextLength > 0 Then
+                Me.txtCherche.Text = Me.txtCherche.Text.Remove(Me.txtCherche.TextLength - 1)
+            ElseIf Not Char.IsControl(e.KeyChar) Then
+                Me.txtCherche.Text &= e.KeyChar
+            End If
             Me.txtCherche.Focus()
             Me.txtCherche.Select(Me.txtCherche.TextLength, 0)
         End If

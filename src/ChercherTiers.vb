@@ -47,7 +47,7 @@ Public Class ChercherTiers
         Me.TiersBindingSource.Filter = "NomTiers Like '%" & motif.ToString() & "%'"
     End Sub
 
-    Private Sub SalarieDataGridView_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles SalarieDataGridView.CellDoubleClick, SalarieDataGridView.CellDoubleClick
+    Private Sub SalarieDataGridView_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles SalarieDataGridView.CellDoubleClick
         ' A RowIndex of -1 is the header row.
         If Me.SalarieDataGridView.SelectedRows.Count = 1 And e.RowIndex > -1 Then
             Me.OK_Button_Click(sender, e)
@@ -56,7 +56,12 @@ Public Class ChercherTiers
 
     Private Sub SalarieDataGridView_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles SalarieDataGridView.KeyPress
         If Not Me.IsInputKey(Asc(e.KeyChar)) Then
-            Me.txtCherche.Text &= e.KeyChar
+            ' Backspace erases the last character; other control characters are not typed.
+            If e.KeyChar = ControlChars.Back AndAlso Me.txtCherche.TextLength > 0 Then
+                Me.txtCherche.Text = Me.txtCherche.Text.Remove(Me.txtCherche.TextLength - 1)
+            ElseIf Not Char.IsControl(e.KeyChar) Then
+                Me.txtCherche.Text &= e.KeyChar
+            End If
             Me.txtCherche.Focus()
             Me.txtCherche.Select(Me.txtCherche.TextLength, 0)
         End If
