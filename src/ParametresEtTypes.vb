@@ -99,10 +99,10 @@ Module ParametresEtTypes
 
         Dim s2 As String = FormatNumber(montant, 2, TriState.False, TriState.False, TriState.False)
         ' The last two characters of the two-decimal text are the cents, whatever the decimal
-        ' separator. Appending them to the whole part drops the separator. For example, 1234.5
-        ' gives "1234.50", then "123450", and with taille 10 it becomes "0000123450". Results
-        ' longer than taille are not cut.
-        s2 = CStr(System.Math.Truncate(montant)) & Mid(s2, s2.Length - 1, 2)
+        ' separator. Appending them to the whole part of that rounded text drops the separator.
+        ' For example, 1234.5 gives "1234.50", then "123450", and with taille 10 it becomes
+        ' "0000123450"; 1234.999 gives "1235.00". Results longer than taille are not cut.
+        s2 = CStr(System.Math.Truncate(CDbl(s2))) & Mid(s2, s2.Length - 1, 2)
         Dim t2 As Integer = taille - s2.Length
         For i As Integer = 1 To t2
             str &= "0"
@@ -321,6 +321,8 @@ Module ParametresEtTypes
         ' Formatting to two decimals rounds the cents, and the last two characters of that text
         ' are read as x.
         s = FormatNumber(valeur2, 2, TriState.False, TriState.False, TriState.False)
+        ' The groups are cut from the rounded amount, so 12.999 reads as 13.
+        valeur2 = CDbl(s)
         x = 0
 
         ' Groups are cut with Mod on the Double, so the remainder keeps its fraction until h is
@@ -352,9 +354,11 @@ Module ParametresEtTypes
         End If
 
         If h > 0 Then
-            ' Dirham(s) is attached only to the last group, so when the last three digits are zero
-            ' no currency word is written. Zero gives an empty string.
+            ' Dirham(s) follows the last group written, so 2000 gives "deux mille Dirham(s) ".
+            ' Zero gives an empty string.
             s = s & getNomNombre(h) & "Dirham(s) "
+        ElseIf s <> "" Then
+            s = s & "Dirham(s) "
         End If
 
         If (x > 0) Then
@@ -730,14 +734,15 @@ Module ParametresEtTypes
 
                 ' format is not reset per column, so a column whose type matches none of these
                 ' keeps the previous column's format.
+                ' NumberFormat takes the English codes; Excel shows them with the local separators.
                 If .Columns(c).ValueType.Name = "DateTime" Then
-                    format = "jj/mm/aaaa"
+                    format = "dd/mm/yyyy"
                 ElseIf .Columns(c).ValueType.Name = "String" Then
                     format = "@"
                 ElseIf .Columns(c).ValueType.Name.StartsWith("Int") Then
-                    format = "# ###0"
+                    format = "#,##0"
                 ElseIf .Columns(c).ValueType.Name = "Double" Then
-                    format = "# ###0,00"
+                    format = "#,##0.00"
                 End If
 
                 For r As Integer = 0 To .RowCount - 1

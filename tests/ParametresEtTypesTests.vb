@@ -19,6 +19,8 @@ Public Class ParametresEtTypesTests
         Assert.Equal("12**", ParametresEtTypes.completerTexte("12", 4, "d"c, "*"c))
         Assert.Equal("0000123450", ParametresEtTypes.completerMontant(1234.5, 10))
         Assert.Equal("000", ParametresEtTypes.completerMontant(0, 3))
+        ' Cents that round up carry into the whole part.
+        Assert.Equal("0000123500", ParametresEtTypes.completerMontant(1234.999, 10))
     End Sub
 
     <Fact>
@@ -28,6 +30,8 @@ Public Class ParametresEtTypesTests
         Assert.Equal("", ParametresEtTypes.GetNomNombreGeneral("0"))
         Assert.Equal("soixante-quinze Dirham(s) et soixante-et-onze centime(s)", ParametresEtTypes.GetNomNombreGeneral("75.71"))
         Assert.Equal("soixante Dirham(s) ", ParametresEtTypes.GetNomNombreGeneral("60"))
+        Assert.Equal("treize Dirham(s) ", ParametresEtTypes.GetNomNombreGeneral(CStr(12.999)))
+        Assert.Equal("deux mille Dirham(s) ", ParametresEtTypes.GetNomNombreGeneral("2000"))
     End Sub
 
     <Fact>
