@@ -295,7 +295,7 @@ Partial Class GenerateurFichierAgents
         '
         'ExportSaveFileDialog
         '
-        Me.ExportSaveFileDialog.Filter = "Fichiers Text |.txt"
+        Me.ExportSaveFileDialog.Filter = "Fichiers Text |*.txt"
         '
         'lblNbLigne
         '

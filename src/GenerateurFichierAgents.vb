@@ -114,7 +114,8 @@ Public Class GenerateurFichierAgents
                 Using MyReader As New Microsoft.VisualBasic.FileIO.TextFieldParser(Fichier)
                     MyReader.SetDelimiters(Separateur)
                     ' The first line of the CSV file is taken as the list of column names.
-                    NomColonnes = MyReader.ReadFields
+                    ' An empty file has no header line, and so no columns.
+                    NomColonnes = If(MyReader.ReadFields, New String() {})
                     For Each monControl In GbColonne.Controls
                         If TypeOf monControl Is ComboBox Then
                             Dim monCombobox As ComboBox = monControl
@@ -157,9 +158,10 @@ Public Class GenerateurFichierAgents
                     currentRow = MyReader.ReadFields()
                     While Not MyReader.EndOfData
                         currentRow = MyReader.ReadFields()
-                        Matricule = currentRow(CmbColumnMatricul.SelectedIndex)
-                        Nom = currentRow(CmbColumnNom.SelectedIndex)
-                        CIN = currentRow(CmbColumnCIN.SelectedIndex)
+                        ' Cut to the export widths, as the Excel values below.
+                        Matricule = Mid(currentRow(CmbColumnMatricul.SelectedIndex), 1, 5)
+                        Nom = Mid(currentRow(CmbColumnNom.SelectedIndex), 1, 30)
+                        CIN = Mid(currentRow(CmbColumnCIN.SelectedIndex), 1, 14)
 
                         If Matricule.Length > 0 Or Nom.Length > 0 Or CIN.Length > 0 Then
 
@@ -180,7 +182,7 @@ Public Class GenerateurFichierAgents
                 objadapter.Fill(dt)
                 For Each myrows As DataRow In dt.Rows
                     ' Excel values are trimmed and cut to the export widths. For example,
-                    ' "1234567" becomes "12345". CSV values are kept as read.
+                    ' "1234567" becomes "12345".
                     Matricule = Mid(myrows.Item(Me.CmbColumnMatricul.Text).ToString.Trim(" "), 1, 5)
                     Nom = Mid(myrows.Item(Me.CmbColumnNom.Text).ToString.Trim(" "), 1, 30)
                     CIN = Mid(myrows.Item(Me.CmbColumnCIN.Text).ToString.Trim(" "), 1, 14)

@@ -50,7 +50,8 @@ Public Class ImporterAgents
                 Dim Liste() As String
                 Using fp
                     fp.SetDelimiters(SeparateurDeColon)
-                    Liste = fp.ReadFields
+                    ' An empty file has no header line, and so no columns.
+                    Liste = If(fp.ReadFields, New String() {})
 
                     For Each ctl As Control In Me.GbColonne.Controls
                         If TypeOf ctl Is ComboBox Then
@@ -207,6 +208,7 @@ Public Class ImporterAgents
             Me.Left = 0 - Me.Size.Width
 
             dlgRes = CType(frm.ShowDialog(), MsgBoxResult)
+            frm.Dispose()
 
             If dlgRes = MsgBoxResult.Ok Then
                 Me.Close()

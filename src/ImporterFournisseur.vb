@@ -56,7 +56,8 @@ Public Class ImporterFournisseur
                     ' Fields are split on ";" only.
                     MyReader.SetDelimiters(strDelim)
                     Dim currentRow As String()
-                    currentRow = MyReader.ReadFields
+                    ' An empty file has no header line, and so no columns.
+                    currentRow = If(MyReader.ReadFields, New String() {})
 
                     For Each cont As Control In GbColonne.Controls
                         If TypeOf (cont) Is ComboBox Then
@@ -281,6 +282,7 @@ Public Class ImporterFournisseur
             Me.Top = 0 - Me.Size.Height
             Me.Left = 0 - Me.Size.Width
             Dim resp As MsgBoxResult = v.ShowDialog()
+            v.Dispose()
             If resp = MsgBoxResult.Ok Then
                 Me.Close()
             ElseIf resp = MsgBoxResult.Cancel Then

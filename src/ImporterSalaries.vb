@@ -67,7 +67,8 @@ Public Class ImporterSalaries
                     MyReader.SetDelimiters(dlmtr)
                     ' Combo order follows this header, and the CSV import relies on that same
                     ' order to index each data row.
-                    Dim cols() As String = MyReader.ReadFields()
+                    ' An empty file has no header line, and so no columns.
+                    Dim cols() As String = If(MyReader.ReadFields(), New String() {})
 
                     'importer les titres des colones dans les combo BOX
                     For Each ctrl As Control In GbColonne.Controls
@@ -248,6 +249,7 @@ Public Class ImporterSalaries
             Me.Left = 0 - Me.Size.Width
 
             Dim rsult As MsgBoxResult = frmV.ShowDialog()
+            frmV.Dispose()
             ' Ok from the viewer ends the import and closes this form.
             If rsult = MsgBoxResult.Ok Then ' ok cmd
                 Me.Close()

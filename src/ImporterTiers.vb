@@ -26,7 +26,8 @@ Public Class ImporterTiers
                     lecteur.SetDelimiters(New String() {delimiteur})
                     Dim chaine() As String
                     ' The first line is the header. Its fields become the column choices.
-                    chaine = lecteur.ReadFields
+                    ' An empty file has no header line, and so no columns.
+                    chaine = If(lecteur.ReadFields, New String() {})
 
                     Dim cb As ComboBox
                     For Each ctr As Control In GbColonne.Controls
@@ -213,6 +214,7 @@ Public Class ImporterTiers
             Left = 0 - Size.Width
 
             Dim res As MsgBoxResult = vis.ShowDialog()
+            vis.Dispose()
 
             ' MsgBoxResult.Ok and Cancel have the same values as DialogResult.OK and Cancel.
             If res = MsgBoxResult.Ok Then

@@ -29,7 +29,8 @@ Public Class ImporterVirementFournisseurs
                     TextFieldParser.SetDelimiters(delimiter)
                     ' The header line fills the lists, so for the required columns SelectedIndex
                     ' equals the field position in each data line.
-                    temp = TextFieldParser.ReadFields()
+                    ' An empty file has no header line, and so no columns.
+                    temp = If(TextFieldParser.ReadFields(), New String() {})
                     For Each obj As Control In Me.GbColonne.Controls
                         If TypeOf obj Is ComboBox Then
                             Dim cmb As ComboBox = obj
@@ -127,7 +128,7 @@ Public Class ImporterVirementFournisseurs
                         If Not String.IsNullOrEmpty(Me.CmbColumnRefCommercial.Text) Then
                             ' CmbColumnRefCommercial has no "f" tag and no empty item, so its
                             ' index is used as is.
-                            refCommercial = temp(Me.CmbColumnRefCommercial.SelectedIndex).ToString().Trim(" ")
+                            refCommercial = ParametresEtTypes.SansAccent(temp(Me.CmbColumnRefCommercial.SelectedIndex).ToString().Trim(" "))
                         Else
                             refCommercial = ""
                         End If
@@ -206,6 +207,7 @@ Public Class ImporterVirementFournisseurs
             Me.Top = 0 - Me.Size.Height
             Me.Left = 0 - Me.Size.Width
             Dim reponse As MsgBoxResult = visualiseur.ShowDialog()
+            visualiseur.Dispose()
             If reponse = MsgBoxResult.Ok Then
                 Me.Close()
             ElseIf reponse = MsgBoxResult.Cancel Then

@@ -27,7 +27,8 @@ Public Class ImporterVirementSalaries
                 Using MyReader As New Microsoft.VisualBasic.FileIO.TextFieldParser(csvFile)
 
                     MyReader.SetDelimiters(fieldSeperator)
-                    Dim strings As String() = MyReader.ReadFields()
+                    ' An empty file has no header line, and so no columns.
+                    Dim strings As String() = If(MyReader.ReadFields(), New String() {})
 
                     'Chargement des headers  
                     For Each ctrll As Control In GbColonne.Controls
@@ -253,6 +254,7 @@ Public Class ImporterVirementSalaries
             Me.Left = 0 - Me.Size.Width
 
             Dim retourautorisation As MsgBoxResult = frm.ShowDialog
+            frm.Dispose()
             If retourautorisation = MsgBoxResult.Ok Then
                 Me.Close()
             ElseIf retourautorisation = MsgBoxResult.Cancel Then
@@ -261,6 +263,8 @@ Public Class ImporterVirementSalaries
             End If
 
         Catch ex As Exception
+            ProgressBarChargement.Visible = False
+            LabelChargement.Visible = False
             MsgBox(ex.Message)
             Me.Location = locationSource
 

@@ -32,7 +32,8 @@ Public Class ImporterVirementTiers
                     ' The first CSV record is taken as the header row. Its field names become the
                     ' column choices, so a CSV mapping is the position of the field in that
                     ' header.
-                    Dim lesChamps As String() = MyReader.ReadFields
+                    ' An empty file has no header line, and so no columns.
+                    Dim lesChamps As String() = If(MyReader.ReadFields, New String() {})
                     Dim ctr As Control
                     For Each ctr In GbColonne.Controls
                         If TypeOf ctr Is ComboBox Then
@@ -244,6 +245,7 @@ Public Class ImporterVirementTiers
             Me.Top = 0 - Me.Size.Height
             Me.Left = 0 - Me.Size.Width
             Dim res As MsgBoxResult = frm.ShowDialog()
+            frm.Dispose()
             If res = MsgBoxResult.Ok Then
                 Me.Close()
             ElseIf res = MsgBoxResult.Cancel Then

@@ -89,10 +89,11 @@ Public Class Impressions
 
     Private Sub remplacerValeurs()
         ' Placeholders are matched in the RTF source, where literal braces are escaped as \{ and
-        ' \}. The values are inserted straight into that source.
+        ' \}. The typed texts get the same escapes, and a backslash is doubled, before they go
+        ' into that source.
         RichTextBoxOrdre.Rtf = RichTextBoxOrdre.Rtf.Replace("\{date\}", " " & FormatDateTime(_dateOrdre, DateFormat.ShortDate))
-        RichTextBoxOrdre.Rtf = RichTextBoxOrdre.Rtf.Replace("\{Ref\}", " " & _reference)
-        RichTextBoxOrdre.Rtf = RichTextBoxOrdre.Rtf.Replace("\{TitreVirement\}", " " & _Objet)
+        RichTextBoxOrdre.Rtf = RichTextBoxOrdre.Rtf.Replace("\{Ref\}", " " & _reference.Replace("\", "\\").Replace("{", "\{").Replace("}", "\}"))
+        RichTextBoxOrdre.Rtf = RichTextBoxOrdre.Rtf.Replace("\{TitreVirement\}", " " & _Objet.Replace("\", "\\").Replace("{", "\{").Replace("}", "\}"))
         RichTextBoxOrdre.Rtf = RichTextBoxOrdre.Rtf.Replace("\{NumCompte\}", _numCompte)
         ' Two decimals, leading zero, no parentheses for negatives, grouped digits. Separators
         ' follow the current culture.
@@ -123,6 +124,7 @@ Public Class Impressions
         Dim PreviewDialog As New BibGenerationVirements.CoolPrintPreviewDialog()
         PreviewDialog.Document = DocToPrint
         PreviewDialog.ShowDialog(Me)
+        PreviewDialog.Dispose()
 
     End Sub
 

@@ -9,8 +9,8 @@ Public Class ListeAgents
     Dim extension As String
 
     ''' <summary>
-    ''' Returns an empty string when every row has a Matricule, CIN and NomEtPrenom. Otherwise it
-    ''' returns a message listing the 1-based row numbers, each followed by a comma.
+    ''' Returns an empty string when every row has a Matricule, CIN and Nom. Otherwise it returns a
+    ''' message listing the 1-based row numbers, each followed by a comma.
     ''' </summary>
     Private Function verifierMatriculeEtCIN() As String
         Dim erreurNumLigne As String = ""
@@ -19,9 +19,9 @@ Public Class ListeAgents
         Dim nomEtPrenom As String
         For i = 0 To dgv.RowCount - 1
             Dim currentRow As DataGridViewRow = dgv.Rows(i)
-            Cin = currentRow.Cells("CIN").Value.ToString
-            matricule = currentRow.Cells("Matricule").Value.ToString
-            nomEtPrenom = currentRow.Cells("NomEtPrenom").Value
+            Cin = currentRow.Cells("CINDataGridViewTextBoxColumn").Value.ToString
+            matricule = currentRow.Cells("MatriculeDataGridViewTextBoxColumn").Value.ToString
+            nomEtPrenom = currentRow.Cells("NomDataGridViewTextBoxColumn").Value.ToString
             If matricule.Length = 0 Or Cin.Length = 0 Or nomEtPrenom.Length = 0 Then erreurNumLigne &= i + 1 & ","
         Next
         If erreurNumLigne <> "" Then
@@ -112,7 +112,8 @@ Public Class ListeAgents
                 Dim fieldText As String = ";"
                 Using parser As New Microsoft.VisualBasic.FileIO.TextFieldParser(file)
                     parser.SetDelimiters(fieldText)
-                    Dim currentRow As String() = parser.ReadFields
+                    ' An empty file has no header line, and so no columns.
+                    Dim currentRow As String() = If(parser.ReadFields, New String() {})
                     For Each combo As Control In GbColonne.Controls
                         If TypeOf combo Is ComboBox Then
                             With CType(combo, ComboBox)
@@ -171,7 +172,7 @@ Public Class ListeAgents
     End Sub
 
     Private Sub BtnGenerer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnGenerer.Click
-        Dim errors As String = ""
+        Dim errors As String = verifierMatriculeEtCIN()
 
         If errors <> "" Then
             MsgBox(errors, 48 + 0, "Génération du fichier agent")

@@ -1086,7 +1086,7 @@ Partial Class ListeFournisseurs
         '
         'ExportSaveFileDialog
         '
-        Me.ExportSaveFileDialog.Filter = "Fichiers CSV |.CSV"
+        Me.ExportSaveFileDialog.Filter = "Fichiers CSV |*.CSV"
         '
         'FournisseurTableAdapter
         '

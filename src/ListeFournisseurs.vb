@@ -152,11 +152,12 @@ Public Class ListeFournisseurs
         CINMandataire2TextBox.TextChanged
         Dim saisie As TextBox
         saisie = sender
+        Dim position As Integer = saisie.SelectionStart
 
-        ' Assigning Text moves the caret to the start, so it is put back at the end to keep typing
-        ' in place.
+        ' Assigning Text moves the caret to the start, so it is put back where it was (SansAccent
+        ' keeps the length) to keep typing in place.
         saisie.Text = ParametresEtTypes.SansAccent(saisie.Text)
-        saisie.Select(saisie.Text.Length, 0)
+        saisie.Select(position, 0)
     End Sub
 
     Private Sub ListeFournisseurs_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -270,7 +271,7 @@ Public Class ListeFournisseurs
         End If
 
         Dim ReponseMessageBox As MsgBoxResult = MsgBox("Voulez vous vraiment supprimer ce fournisseur, cette action supprimera tous les virements vers ce fournisseur.", MsgBoxStyle.YesNo Or _
-                            MsgBoxStyle.Critical Or MsgBoxStyle.Question, "Suppression de fournisseur")
+                            MsgBoxStyle.Critical, "Suppression de fournisseur")
 
         If ReponseMessageBox = vbYes Then
             Dim dt As DsGestionVirements.FournisseurDataTable = DsGestionVirements.Fournisseur
@@ -300,7 +301,7 @@ Public Class ListeFournisseurs
         End If
 
         Dim ReponseMessageBox As MsgBoxResult = MsgBox("Voulez vous vraiment supprimer Tous les fournisseurs, cette action supprimera tous les virements fournisseur (VCOM).", MsgBoxStyle.YesNo Or _
-                            MsgBoxStyle.Critical Or MsgBoxStyle.Question, "Suppression des fournisseurs")
+                            MsgBoxStyle.Critical, "Suppression des fournisseurs")
 
         If ReponseMessageBox = vbYes Then
             ' The table is cleared in memory and all rows are deleted in the database directly, so
@@ -342,11 +343,11 @@ Public Class ListeFournisseurs
             Else
                 saisie.BackColor = Color.White
 
-                If saisie Is cmbVille Then
+                If saisie Is cmbVille AndAlso VilleBindingSource.Find("CodeVille", saisie.Text) >= 0 Then
                     ' The matching Ville row is selected so that lblVille, bound to NomVille,
-                    ' shows the city name for the typed code.
+                    ' shows the city name for the typed code. An unknown code leaves the list as it is.
                     VilleBindingSource.Position = VilleBindingSource.Find("CodeVille", saisie.Text)
-                ElseIf saisie Is cmbBanque Then
+                ElseIf saisie Is cmbBanque AndAlso BanquesBindingSource.Find("CodeBanque", saisie.Text) >= 0 Then
                     BanquesBindingSource.Position = BanquesBindingSource.Find("CodeBanque", saisie.Text)
                 End If
             End If

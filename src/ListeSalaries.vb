@@ -136,7 +136,8 @@ Public Class ListeSalaries
             rep = MsgBox("Voulez vous vraiment supprimer ce Salarié.", MsgBoxStyle.Exclamation Or MsgBoxStyle.YesNo, "Suppression de salarié")
             If (rep = MsgBoxResult.Yes) Then
                 drs = DsGestionVirements.Salarie
-                drs.Rows(SalarieBindingSource.Position).Delete()
+                ' The current row of the list, which a sorted grid no longer keeps in table order.
+                CType(SalarieBindingSource.Current, DataRowView).Row.Delete()
                 i = 1
                 lastindex = drs.Rows.Count - 1
                 ' Deleted rows stay in Rows until Update, so the loop runs over them but skips
@@ -237,10 +238,10 @@ Public Class ListeSalaries
                 'sélectionner le nom de la ville correspondante et aussi de la banque 
                 If cmbBox Is cmbVille Then
                     ' Moves the city list to the row whose code matches the typed text, so
-                    ' lblVille can show the matching name.
-                    Me.VilleBindingSource.Position = Me.VilleBindingSource.Find("CodeVille", cmbBox.Text)
+                    ' lblVille can show the matching name. An unknown code leaves the list as it is.
+                    If Me.VilleBindingSource.Find("CodeVille", cmbBox.Text) >= 0 Then Me.VilleBindingSource.Position = Me.VilleBindingSource.Find("CodeVille", cmbBox.Text)
                 Else
-                    If cmbBox Is cmbBanque Then
+                    If cmbBox Is cmbBanque And Me.BanquesBindingSource.Find("CodeBanque", cmbBox.Text) >= 0 Then
                         Me.BanquesBindingSource.Position = Me.BanquesBindingSource.Find("CodeBanque", cmbBox.Text)
                     End If
 
@@ -272,27 +273,23 @@ Public Class ListeSalaries
         If SalarieBindingSource.Position >= 0 Then
             rib = ""
             Try
-                ' On a new row NumCompte can be DBNull, and converting it to String throws. The
-                ' boxes are then left as they are.
+                ' On a new row NumCompte can be DBNull, and converting it to String throws. rib
+                ' then stays empty.
                 rib = SalarieBindingSource.Current("NumCompte")
             Catch ex As Exception
-                Exit Sub
             End Try
-            ' An empty account also leaves the boxes unchanged, which is why BtnAjouter_Click
-            ' clears them itself.
-            If Not (String.IsNullOrEmpty(rib)) Then
 
-                ' NumCompte is 24 characters: bank 1-3, city 4-6, siege 7-11, racine 12-17,
-                ' ordinal 18-20, cle 21-22, cle RIB 23-24. These offsets must match the
-                ' concatenation in OK_Button_Click and the MaxLength of each box.
-                cmbBanque.Text = Mid(rib, 1, 3)
-                cmbVille.Text = Mid(rib, 4, 3)
-                txtSiege.Text = Mid(rib, 7, 5)
-                txtRacine.Text = Mid(rib, 12, 6)
-                txtOrdinal.Text = Mid(rib, 18, 3)
-                txtCle.Text = Mid(rib, 21, 2)
-                txtCleRIB.Text = Mid(rib, 23, 2)
-            End If
+            ' NumCompte is 24 characters: bank 1-3, city 4-6, siege 7-11, racine 12-17,
+            ' ordinal 18-20, cle 21-22, cle RIB 23-24. These offsets must match the
+            ' concatenation in OK_Button_Click and the MaxLength of each box. An empty account
+            ' empties the boxes, so none keeps the previous employee's account.
+            cmbBanque.Text = Mid(rib, 1, 3)
+            cmbVille.Text = Mid(rib, 4, 3)
+            txtSiege.Text = Mid(rib, 7, 5)
+            txtRacine.Text = Mid(rib, 12, 6)
+            txtOrdinal.Text = Mid(rib, 18, 3)
+            txtCle.Text = Mid(rib, 21, 2)
+            txtCleRIB.Text = Mid(rib, 23, 2)
         Else
             cmbBanque.Text = ""
             cmbVille.Text = ""
@@ -312,7 +309,7 @@ Public Class ListeSalaries
     End Sub
 
     Private Sub cmbBanque_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbBanque.SelectedIndexChanged, cmbBanque.TextChanged
-        If cmbBanque.SelectedIndex >= 0 And cmbBanque.Text.Length > 0 Then
+        If cmbBanque.SelectedIndex >= 0 AndAlso cmbBanque.Text = cmbBanque.GetItemText(cmbBanque.SelectedItem) Then
             ' ValueMember is "Banque", so SelectedValue is the bank name shown beside the code.
             Me.lblBanque.Text = Me.cmbBanque.SelectedValue
         Else
@@ -321,7 +318,7 @@ Public Class ListeSalaries
     End Sub
     
     Private Sub cmbVille_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbVille.SelectedIndexChanged, cmbVille.TextChanged
-        If Me.cmbVille.SelectedIndex >= 0 And Me.cmbVille.Text.Length > 0 Then
+        If Me.cmbVille.SelectedIndex >= 0 AndAlso Me.cmbVille.Text = Me.cmbVille.GetItemText(Me.cmbVille.SelectedItem) Then
             Me.lblVille.Text = Me.cmbVille.SelectedValue
         Else
             Me.lblVille.Text = ""
@@ -351,9 +348,10 @@ Public Class ListeSalaries
 
     Private Sub saisie_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CINTextBox.TextChanged, MatriculeTextBox.TextChanged, NomEtPrenomTextBox.TextChanged
         Dim textbox As TextBox = CType(sender, TextBox)
+        Dim position As Integer = textbox.SelectionStart
         textbox.Text = SansAccent(textbox.Text)
-        ' Rewriting Text puts the caret at the start, so it is moved back to the end to keep
-        ' typing natural.
-        textbox.Select(textbox.Text.Length, 0)
+        ' Rewriting Text puts the caret at the start, so it is moved back where it was (SansAccent
+        ' keeps the length) to keep typing natural.
+        textbox.Select(position, 0)
     End Sub
 End Class

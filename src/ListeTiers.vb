@@ -124,11 +124,12 @@ Public Class ListeTiers
             Exit Sub
         End If
 
-        Dim result As MsgBoxResult = MsgBox("Voulez vous vraiment supprimer ce Tiers.", vbCritical + MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Suppression de tiers")
+        Dim result As MsgBoxResult = MsgBox("Voulez vous vraiment supprimer ce Tiers.", vbCritical + MsgBoxStyle.YesNo, "Suppression de tiers")
         If result = vbYes Then
             Dim tiers As DsGestionVirements.TiersDataTable
             tiers = DsGestionVirements.Tiers
-            tiers.Rows(TiersBindingSource.Position).Delete()
+            ' The current row of the list, which a sorted grid no longer keeps in table order.
+            CType(TiersBindingSource.Current, DataRowView).Row.Delete()
             ' Renumbers the rows still present as 1, 2, 3… in table order. Deleting number 2 of 4
             ' turns 3 and 4 into 2 and 3.
             Dim numEnregistrement As Integer = 1
@@ -149,7 +150,7 @@ Public Class ListeTiers
             Exit Sub
         End If
 
-        Dim result As MsgBoxResult = MsgBox("Voulez vous vraiment supprimer tous les tiers.", vbCritical + MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Suppression des tiers")
+        Dim result As MsgBoxResult = MsgBox("Voulez vous vraiment supprimer tous les tiers.", vbCritical + MsgBoxStyle.YesNo, "Suppression des tiers")
         If result = vbYes Then
             ' Clear drops the rows without marking them deleted, so the later Update sends no
             ' deletes. DeleteAll is what empties the database table.
@@ -200,11 +201,11 @@ Public Class ListeTiers
                 Exit Sub
             Else
                 tb.BackColor = Color.White
-                If tb Is cmbVille Then
+                If tb Is cmbVille AndAlso VilleBindingSource.Find("CodeVille", tb.Text) >= 0 Then
                     ' Moves the list to the typed code so that SelectedValue, and the name label,
-                    ' match it.
+                    ' match it. A code that is not in the list leaves the list where it is.
                     VilleBindingSource.Position = VilleBindingSource.Find("CodeVille", tb.Text)
-                ElseIf tb Is cmbBanque Then
+                ElseIf tb Is cmbBanque AndAlso BanquesBindingSource.Find("CodeBanque", tb.Text) >= 0 Then
                     BanquesBindingSource.Position = BanquesBindingSource.Find("CodeBanque", tb.Text)
                 End If
             End If
@@ -222,23 +223,19 @@ Public Class ListeTiers
         If TiersBindingSource.Position >= 0 Then
             Dim NumCompte As String = ""
             Try
-                ' A NumCompte that is null cannot be converted to String. The account fields are
-                ' then left as they were.
+                ' A NumCompte that is null cannot be converted to String. It then stays empty.
                 NumCompte = TiersBindingSource.Current("NumCompte")
             Catch ex As Exception
-                Exit Sub
             End Try
-            If Not String.IsNullOrEmpty(NumCompte) Then
-                ' Offsets follow the layout built in OK_Button_Click: 1, 4, 7, 12, 18, 21, 23. For
-                ' example, characters 12 to 17 are the racine.
-                cmbBanque.Text = Mid(NumCompte, 1, 3)
-                cmbVille.Text = Mid(NumCompte, 4, 3)
-                txtSiege.Text = Mid(NumCompte, 7, 5)
-                txtRacine.Text = Mid(NumCompte, 12, 6)
-                txtOrdinal.Text = Mid(NumCompte, 18, 3)
-                txtCle.Text = Mid(NumCompte, 21, 2)
-                txtCleRIB.Text = Mid(NumCompte, 23, 2)
-            End If
+            ' Offsets follow the layout built in OK_Button_Click: 1, 4, 7, 12, 18, 21, 23. For
+            ' example, characters 12 to 17 are the racine. An empty account empties the fields.
+            cmbBanque.Text = Mid(NumCompte, 1, 3)
+            cmbVille.Text = Mid(NumCompte, 4, 3)
+            txtSiege.Text = Mid(NumCompte, 7, 5)
+            txtRacine.Text = Mid(NumCompte, 12, 6)
+            txtOrdinal.Text = Mid(NumCompte, 18, 3)
+            txtCle.Text = Mid(NumCompte, 21, 2)
+            txtCleRIB.Text = Mid(NumCompte, 23, 2)
         Else
             cmbBanque.Text = ""
             cmbVille.Text = ""
@@ -251,7 +248,7 @@ Public Class ListeTiers
     End Sub
 
     Private Sub cmbBanque_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbBanque.TextChanged, cmbBanque.SelectedIndexChanged
-        If cmbBanque.SelectedIndex >= 0 And cmbBanque.Text.Length > 0 Then
+        If cmbBanque.SelectedIndex >= 0 AndAlso cmbBanque.Text = cmbBanque.GetItemText(cmbBanque.SelectedItem) Then
             ' Shows the Banque value of the selected code, or nothing when no listed code matches.
             lblBanque.Text = cmbBanque.SelectedValue
         Else
@@ -260,7 +257,7 @@ Public Class ListeTiers
     End Sub
 
     Private Sub cmbVille_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbVille.TextChanged, cmbVille.SelectedIndexChanged
-        If cmbVille.SelectedIndex >= 0 And cmbVille.Text.Length > 0 Then
+        If cmbVille.SelectedIndex >= 0 AndAlso cmbVille.Text = cmbVille.GetItemText(cmbVille.SelectedItem) Then
             lblVille.Text = cmbVille.SelectedValue
         Else
             lblVille.Text = ""
@@ -288,11 +285,12 @@ Public Class ListeTiers
 
     Private Sub Saisie_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IdNationalTextBox.TextChanged, NomTiersTextBox.TextChanged
         Dim tb As System.Windows.Forms.TextBox = sender
+        Dim position As Integer = tb.SelectionStart
         ' Setting Text raises TextChanged again for the new value.
         tb.Text = ParametresEtTypes.SansAccent(tb.Text)
-        ' Replacing Text moves the caret to the start. This puts it back at the end so typing can
-        ' continue.
-        tb.Select(tb.Text.Length, 0)
+        ' Replacing Text moves the caret to the start. This puts it back where it was, as
+        ' SansAccent keeps the length, so typing can continue in place.
+        tb.Select(position, 0)
     End Sub
 
 

@@ -60,6 +60,13 @@ Public Class AgentsTests
             Assert.EndsWith("R0000000000015050", lignes(5))
             Assert.Equal("990006" & "0000000000037625", lignes(7))
         Next
+
+        ' An agent without CIN stops the generation before the file is asked for.
+        l.DsGestionVirements.Agents(2).CIN = ""
+        Ui.Repondre(Of Form)(Sub(d) d.Close(), Function(d) d.GetType().FullName.Contains("CommonDialog") AndAlso l.DsGestionVirements.Agents(2).CIN = "")
+        l.BtnGenerer.PerformClick()
+        Assert.Contains(Ui.Messages, Function(m) m.EndsWith("le numéro est : 3,"))
+        l.DsGestionVirements.Agents(2).CIN = "EF9012"
         l.Close()
     End Sub
 End Class

@@ -19,6 +19,8 @@ Public Class ListeTiersTests
     <Fact>
     Public Sub AjouteDeuxPayesQuiReviennentDeLaBaseAvecLeurId()
         Dim f As New ListeTiers With {.DsGestionVirements = New DsGestionVirements}
+        f.DsGestionVirements.Ville.Rows.Add("764", "FES")
+        f.DsGestionVirements.Ville.Rows.Add("780", "RABAT")
         f.Show()
         f.BtnAjouter.PerformClick()
         Saisir(f, "ALPHA", "011780000012345678901296")
@@ -27,6 +29,14 @@ Public Class ListeTiersTests
         Saisir(f, "BETA", "011780000021111112223356")
         f.OK_Button.PerformClick()
         Assert.Equal(2, f.DataGridView1.Rows.Count)
+        ' A full code that is not in the list stays as typed, with no name beside it.
+        f.btnModifier.PerformClick()
+        f.cmbVille.Text = "999"
+        Assert.Equal("999", f.cmbVille.Text)
+        Assert.Equal("", f.lblVille.Text)
+        f.cmbVille.Text = "764"
+        Assert.Equal("FES", f.lblVille.Text)
+        f.Cancel_Button.PerformClick()
         f.Close()
 
         Dim ds As New DsGestionVirements

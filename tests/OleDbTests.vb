@@ -57,5 +57,22 @@ Public Class OleDbTests
         Dim lignes As String() = File.ReadAllLines(g.ExportSaveFileDialog.FileName)
         Assert.Equal(2, lignes.Length)
         Assert.Equal("AB1210002" & ParametresEtTypes.completerTexte("BENNANI AMAL", 30) & ParametresEtTypes.completerTexte("CD5678", 14) & Space(17), lignes(1))
+
+        ' From a CSV file, an over-long matricule and CIN are cut to their widths as from a sheet.
+        Dim csv As String = Path.Combine(Dossier, "agents.csv")
+        File.WriteAllText(csv, "Matricul;Nom;CIN" & vbCrLf & "1234567;DRISSI KARIM;AB123456789012345" & vbCrLf)
+        g = New GenerateurFichierAgents
+        g.Show()
+        g.OpenExcel.FileName = csv
+        Ui.ValiderFichier("Open")
+        g.btnParcourir.PerformClick()
+        Ui.Colonnes(g.GbColonne)
+        g.btnImporter.PerformClick()
+        g.txtCodeSociete.Text = "CD34"
+        g.ExportSaveFileDialog.InitialDirectory = Dossier
+        Ui.ValiderFichier("Save")
+        g.BtnGenerer.PerformClick()
+        g.Close()
+        Assert.Equal({"CD3412345" & ParametresEtTypes.completerTexte("DRISSI KARIM", 30) & "AB123456789012" & Space(17)}, File.ReadAllLines(g.ExportSaveFileDialog.FileName))
     End Sub
 End Class

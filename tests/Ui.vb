@@ -1,4 +1,4 @@
-''' <summary>Runs the form's message loop as a user's session would: message boxes get their default button, other dialogs the answers given beforehand.</summary>
+''' <summary>Runs the form's message loop as a user's session would: message boxes get their default button unless an answer was given beforehand, as other dialogs get.</summary>
 Public Module Ui
     Public ReadOnly Messages As New List(Of String)
     Private ReadOnly Reponses As New List(Of Func(Of Form, Action))
@@ -17,7 +17,7 @@ Public Module Ui
 
     Private Sub Minuterie_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Minuterie.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-            If f.GetType().Name.Contains("MessageBox") Then
+            If f.GetType().Name.Contains("MessageBox") AndAlso Not Reponses.Any(Function(r) r(f) IsNot Nothing) Then
                 Dim texte As Reflection.FieldInfo = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 Messages.Add(If(texte Is Nothing, f.Text, CStr(texte.GetValue(f))))
                 f.Close()
