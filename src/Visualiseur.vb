@@ -41,6 +41,7 @@ Public Class Visualiseur
     Private Delegate Sub updateProgresseDelegate(ByVal i As Integer)
     Private Delegate Sub affichage()
     Private Delegate Sub afficherMsgBoxDelegate(ByVal msg As String)
+    Private Delegate Sub majValeurDelegate(ByVal cell As DataGridViewCell, ByVal valeur As Object)
 #End Region
 
     ''' <summary>
@@ -504,7 +505,7 @@ Public Class Visualiseur
         Else
             Try
                 Dim dateNaissance As Date = CDate(cell.Value.ToString())
-                cell.Value = dateNaissance.ToShortDateString()
+                Me.majValeur(cell, dateNaissance.ToShortDateString())
             Catch ex As Exception
                 Return Me.SetErreur(cell, "Date Naissance invalide")
             End Try
@@ -595,7 +596,7 @@ Public Class Visualiseur
         End With
         ' The uppercased code is written back into the cell, so the value later imported is the
         ' normalized one.
-        cell.Value = cell.Value.ToString().ToUpper()
+        Me.majValeur(cell, cell.Value.ToString().ToUpper())
         If String.IsNullOrEmpty(cell.Value.ToString()) Then
             Return Me.SetErreur(cell, "Code opération invalide")
         ElseIf Len(cell.Value) > 1 Then
@@ -627,10 +628,10 @@ Public Class Visualiseur
     ''' There is no range check; any parsable number passes.
     ''' </summary>
     Private Function VerifierMontant(ByVal cell As DataGridViewCell) As Alert
-        If String.IsNullOrEmpty(cell.Value.ToString().Trim()) Then cell.Value = 0
+        If String.IsNullOrEmpty(cell.Value.ToString().Trim()) Then Me.majValeur(cell, 0)
         Try
             Dim montant As Double = CDbl(cell.Value.ToString())
-            cell.Value = montant.ToString()
+            Me.majValeur(cell, montant.ToString())
         Catch ex As Exception
             Return Me.SetErreur(cell, "Montant incorrect")
         End Try
@@ -793,6 +794,7 @@ Public Class Visualiseur
     ''' empty.
     ''' </summary>
     Private Sub importation()
+        Dim reussie As Boolean = True
         If Me.Tag = "Tiers" Then
             Try
                 Dim dt As DsGestionVirements.TiersDataTable = Me.DsGestionVirements.Tiers
@@ -820,6 +822,7 @@ Public Class Visualiseur
             Catch ex As Exception
                 ' Rows added before the failing row stay in the table.
                 Me.afficherMsgBox(ex.Source & " : " & ex.Message)
+                reussie = False
             End Try
         ElseIf Me.Tag = "Salaries" Then
             Try
@@ -844,6 +847,7 @@ Public Class Visualiseur
                 Next
             Catch ex As Exception
                 Me.afficherMsgBox(ex.Source & " : " & ex.Message)
+                reussie = False
             End Try
         ElseIf Me.Tag = "Agents" Then
             Try
@@ -877,6 +881,7 @@ Public Class Visualiseur
             Catch ex As Exception
 
                 Me.afficherMsgBox(ex.Source & " : " & ex.Message)
+                reussie = False
             End Try
 
         ElseIf Me.Tag = "Fournisseurs" Then
@@ -920,11 +925,13 @@ Public Class Visualiseur
 
             Catch ex As Exception
                 Me.afficherMsgBox(ex.Source & " : " & ex.Message)
+                reussie = False
             End Try
 
         End If
         Me.finProgression()
-        Me.finImportation()
+        ' After a failure the form stays open, so the error is not followed by the success message.
+        If reussie Then Me.finImportation()
     End Sub
 
 
@@ -936,9 +943,9 @@ Public Class Visualiseur
     End Sub
 
     Private Sub Visualiseur_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' This compares for Running exactly. A thread waiting inside Invoke reports WaitSleepJoin,
-        ' which is how the Close issued from finImportation is not cancelled here.
-        If t.ThreadState = ThreadState.Running Then
+        ' Closing is refused while the import thread is alive, also while it waits inside Invoke.
+        ' The Close issued from finImportation comes with DialogResult OK and goes through.
+        If t.IsAlive AndAlso Me.DialogResult <> Windows.Forms.DialogResult.OK Then
             MsgBox("le processus d'importation en cours..", MsgBoxStyle.OkOnly, "Importation de virement de salaire")
             e.Cancel = True
         End If
@@ -948,7 +955,8 @@ Public Class Visualiseur
         If Not Me.analysethread Is Nothing Then
             Dim result As MsgBoxResult = MsgBox("le processus d'analyse de données en cours, [OK] pour arrêter l'analyse et quitter", MsgBoxStyle.OkCancel, "Importation des données")
             If result = MsgBoxResult.Ok Then
-                Me.analysethread.Abort()
+                ' The analysis may have ended while the box was open.
+                If Me.analysethread IsNot Nothing Then Me.analysethread.Abort()
             ElseIf result = MsgBoxResult.Cancel Then
                 e.Cancel = True
             End If
@@ -1136,15 +1144,33 @@ Public Class Visualiseur
     End Sub
 
     Private Sub initGridView()
-        For Each row As DataGridViewRow In Me.dgvData.Rows
-            row.ErrorText = ""
+        If Me.dgvData.InvokeRequired Then
+            Dim d As New affichage(AddressOf initGridView)
+            Me.dgvData.Invoke(d)
+        Else
+            For Each row As DataGridViewRow In Me.dgvData.Rows
+                row.ErrorText = ""
 
-            For Each cell As DataGridViewCell In row.Cells
-                cell.Style.BackColor = Color.White
-                cell.ErrorText = ""
-                cell.ToolTipText = ""
+                For Each cell As DataGridViewCell In row.Cells
+                    cell.Style.BackColor = Color.White
+                    cell.ErrorText = ""
+                    cell.ToolTipText = ""
+                Next
             Next
-        Next
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Writes a cell's value on the UI thread; the Verifier functions also run on the analysis
+    ''' thread.
+    ''' </summary>
+    Private Sub majValeur(ByVal cell As DataGridViewCell, ByVal valeur As Object)
+        If Me.dgvData.InvokeRequired Then
+            Dim d As New majValeurDelegate(AddressOf majValeur)
+            Me.dgvData.Invoke(d, cell, valeur)
+        Else
+            cell.Value = valeur
+        End If
     End Sub
 
     ''' <summary>
@@ -1306,6 +1332,19 @@ Public Class Visualiseur
 
             End If
 
+            If alert IsNot Nothing AndAlso alert.colonne <> colone Then
+                ' The CodeOp and Montant pair flagged the other cell, so the edited cell passed its
+                ' own check and loses any error it had.
+                cell.ErrorText = ""
+                cell.Style.BackColor = Color.White
+                cell.ToolTipText = ""
+                myObj = New Alert
+                myObj.colonne = colone
+                myObj.ligne = e.RowIndex
+                Me.listAvertissement.Remove(myObj)
+                Me.listErreurs.Remove(myObj)
+            End If
+
             If alert Is Nothing Then
                 cell.ErrorText = ""
                 cell.Style.BackColor = Color.White
@@ -1331,10 +1370,13 @@ Public Class Visualiseur
 
             Else
                 With dgvData.Rows
-                    ' A warning sets no ErrorText, so it never appears in the row's error text.
+                    ' A warning clears the cell's error, so the row's error text and the error list
+                    ' no longer count it.
                     If alert.type = typeAlert.Avertissement Then
                         .Item(alert.ligne).Cells(alert.colonne).Style.BackColor = Color.Yellow
                         .Item(alert.ligne).Cells(alert.colonne).ToolTipText = alert.message
+                        .Item(alert.ligne).Cells(alert.colonne).ErrorText = ""
+                        Me.listErreurs.Remove(alert)
                     Else
                         .Item(alert.ligne).Cells(alert.colonne).Style.BackColor = Color.LightCoral
                         .Item(alert.ligne).Cells(alert.colonne).ErrorText = alert.message

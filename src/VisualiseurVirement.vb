@@ -115,10 +115,10 @@ Public Class VisualiseurVirement
                     ' Supplier import always looks up the FournisseurRow by this Tag. An unknown
                     ' account is an error, so import can only be enabled once every row has its
                     ' Tag.
-                    dgvData.Rows(cell.RowIndex).Cells("NomFournisseur").Tag = id.Value
-                    dgvData.Rows(cell.RowIndex).Cells("Statut").Value = "Existant"
+                    majvalue(dgvData.Rows(cell.RowIndex).Cells("NomFournisseur"), "Tag", id.Value)
+                    majvalue(dgvData.Rows(cell.RowIndex).Cells("Statut"), "Value", "Existant")
                 Else
-                    dgvData.Rows(cell.RowIndex).Cells("Statut").Value = "Introuvable"
+                    majvalue(dgvData.Rows(cell.RowIndex).Cells("Statut"), "Value", "Introuvable")
                     Return SetErreur(cell, "Fournisseur introuvable.")
 
                 End If
@@ -383,7 +383,7 @@ Public Class VisualiseurVirement
             ' text that does not parse is reported as too long.
             Try
                 Dim d As Date = CType(cell.Value.ToString(), Date)
-                cell.Value = d.ToShortDateString
+                majvalue(cell, "Value", d.ToShortDateString)
             Catch ex As Exception
                 Return SetErreur(cell, "Dépacement de capacité 10 caracères maximum.")
             End Try
@@ -408,7 +408,7 @@ Public Class VisualiseurVirement
             Dim m As Double = CType(FormatNumber(montant, 2, 0, 0, 0), Double)
             ' The cell is rewritten with the parsed number before the decimal check, so the grid
             ' shows the normalized value even when the check fails.
-            cell.Value = montant.ToString()
+            majvalue(cell, "Value", montant.ToString())
             If montant <> m Then
                 Return SetErreur(cell, "Montant incorrect (Valeur après la virgule).")
             End If
@@ -483,6 +483,7 @@ Public Class VisualiseurVirement
     End Sub
 
     Private Sub importation()
+        Dim reussie As Boolean = True
 
         If Me.Tag = "Tiers" Then
             Try
@@ -534,6 +535,7 @@ Public Class VisualiseurVirement
 
             Catch ex As Exception
                 afficherMsgBox(ex.Source & " : " & ex.Message)
+                reussie = False
             End Try
         ElseIf Me.Tag = "Fournisseurs" Then
 
@@ -563,6 +565,7 @@ Public Class VisualiseurVirement
 
             Catch ex As Exception
                 afficherMsgBox(ex.Source & " : " & ex.Message)
+                reussie = False
             End Try
 
         ElseIf Me.Tag = "Salaries" Then
@@ -603,12 +606,14 @@ Public Class VisualiseurVirement
                 Next
             Catch ex As Exception
                 afficherMsgBox(ex.Source & " : " & ex.Message)
+                reussie = False
             End Try
 
         End If
 
         finProgression()
-        finImportation()
+        ' After a failure the form stays open, so the error is not followed by the success message.
+        If reussie Then finImportation()
 
     End Sub
 
@@ -685,7 +690,9 @@ Public Class VisualiseurVirement
     End Sub
 
     Private Sub VisualiseurVirement_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        If t.ThreadState = Threading.ThreadState.Running Then
+        ' Refused while the import thread is alive, also while it waits inside Invoke. The Close
+        ' issued from finImportation comes with DialogResult OK and goes through.
+        If t.IsAlive AndAlso Me.DialogResult <> Windows.Forms.DialogResult.OK Then
 
             MsgBox("le processus d'importation en cours..", MsgBoxStyle.OkOnly, "Importation de virement de salaire")
             e.Cancel = True
@@ -695,7 +702,8 @@ Public Class VisualiseurVirement
         If Not analysethread Is Nothing Then
             Dim result As MsgBoxResult = MsgBox("le processus d'analyse de données en cours, [OK] pour arrêter l'analyse et quitter", MsgBoxStyle.OkCancel, "Importation de virement de salaires")
             If result = MsgBoxResult.Ok Then
-                analysethread.Abort()
+                ' The analysis may have ended while the box was open.
+                If analysethread IsNot Nothing Then analysethread.Abort()
             ElseIf result = MsgBoxResult.Cancel Then
                 e.Cancel = True
             End If
@@ -897,6 +905,11 @@ Public Class VisualiseurVirement
                     alert = VerifierNumCompteFournisseur(cell)
                 Else
                     alert = VerifierNumCompte(cell)
+                    ' The status and id follow the new account, as the analysis sets them.
+                    Dim da As New GenerationVirements.DsGestionVirementsTableAdapters.QueriesTableAdapter
+                    Dim id As Nullable(Of Integer) = If(Me.Tag = "Tiers", da.getIdTiers(cell.Value.ToString()), da.GetIdSalarie(cell.Value.ToString()))
+                    If id.HasValue Then dgvData.Rows(e.RowIndex).Cells(If(Me.Tag = "Tiers", "NomTiers", "NomEtPrenom")).Tag = id.Value
+                    dgvData.Rows(e.RowIndex).Cells("Statut").Value = If(id.HasValue, "Existant", "Nouveau")
                 End If
             ElseIf colName = "NomEtPrenom" Then
                 alert = VerifierNomEtPrenom(cell)
@@ -958,6 +971,9 @@ Public Class VisualiseurVirement
                 If alert.type = typeAlert.Avertissement Then
                     rows(alert.ligne).Cells(alert.colonne).Style.BackColor = Color.Yellow
                     rows(alert.ligne).Cells(alert.colonne).ToolTipText = alert.message
+                    ' A warning replaces an error the cell had.
+                    rows(alert.ligne).Cells(alert.colonne).ErrorText = ""
+                    listErreurs.Remove(alert)
                 Else
 
                     rows(alert.ligne).Cells(alert.colonne).Style.BackColor = Color.LightCoral
