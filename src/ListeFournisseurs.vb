@@ -246,18 +246,17 @@ Public Class ListeFournisseurs
             Catch ex As Exception
                 Exit Sub
             End Try
-            If Not String.IsNullOrEmpty(RIB) Then
-                ' The stored NumCompte is split back into parts with 1-based Mid. Positions 1–3
-                ' are banque, 4–6 ville, 7–11 siege, 12–17 racine, 18–20 ordinal, 21–22 cle and
-                ' 23–24 cle RIB. This layout must match the concatenation in OK_Button_Click.
-                cmbBanque.Text = Mid(RIB, 1, 3)
-                cmbVille.Text = Mid(RIB, 4, 3)
-                txtSiege.Text = Mid(RIB, 7, 5)
-                txtRacine.Text = Mid(RIB, 12, 6)
-                txtOrdinal.Text = Mid(RIB, 18, 3)
-                txtCle.Text = Mid(RIB, 21, 2)
-                txtCleRIB.Text = Mid(RIB, 23, 2)
-            End If
+            ' The stored NumCompte is split back into parts with 1-based Mid. Positions 1–3
+            ' are banque, 4–6 ville, 7–11 siege, 12–17 racine, 18–20 ordinal, 21–22 cle and
+            ' 23–24 cle RIB. This layout must match the concatenation in OK_Button_Click. An
+            ' empty account empties the fields.
+            cmbBanque.Text = Mid(RIB, 1, 3)
+            cmbVille.Text = Mid(RIB, 4, 3)
+            txtSiege.Text = Mid(RIB, 7, 5)
+            txtRacine.Text = Mid(RIB, 12, 6)
+            txtOrdinal.Text = Mid(RIB, 18, 3)
+            txtCle.Text = Mid(RIB, 21, 2)
+            txtCleRIB.Text = Mid(RIB, 23, 2)
         Else
             cmbBanque.Text = "" : cmbVille.Text = ""
             txtCle.Text = "" : txtCleRIB.Text = "" : txtOrdinal.Text = "" : txtRacine.Text = "" : txtSiege.Text = ""
