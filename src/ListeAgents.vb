@@ -190,71 +190,75 @@ Public Class ListeAgents
             ' FileMode.Create overwrites an existing file of the same name.
             Dim fs As IO.FileStream = New IO.FileStream(dossierExportation, IO.FileMode.Create)
             Dim sw As StreamWriter = New StreamWriter(fs)
-            Dim sommeMontant As Double = 0
-            ' The header line is "11", the ten-character reference, and the company code padded to
-            ' 4. Agent lines start with "22" and the totals line with "99".
-            sw.Write("11")
-            Dim refFichierSalaire As String
-            refFichierSalaire = ParametresEtTypes.GetTexteParametre("RefFichier")
+            ' Finally closes the file even when a line fails, so it is not left locked.
+            Try
+                Dim sommeMontant As Double = 0
+                ' The header line is "11", the ten-character reference, and the company code padded to
+                ' 4. Agent lines start with "22" and the totals line with "99".
+                sw.Write("11")
+                Dim refFichierSalaire As String
+                refFichierSalaire = ParametresEtTypes.GetTexteParametre("RefFichier")
 
-            'verification de la date pour pouvoir incrementer sinon faire sa a chaques x jours
-            If Mid(refFichierSalaire, 1, 8).Equals(String.Format("{0:yyyyMMdd}", Date.Now)) Then
+                'verification de la date pour pouvoir incrementer sinon faire sa a chaques x jours
+                If Mid(refFichierSalaire, 1, 8).Equals(String.Format("{0:yyyyMMdd}", Date.Now)) Then
 
-                ' The part after the first eight characters is the day's counter. The loop moves
-                ' past the stored value, so a stored counter of 03 yields 04. Past 99 the "00"
-                ' format widens to three digits. A non-numeric suffix throws on the Integer
-                ' conversion.
-                Dim numero As Integer = Mid(refFichierSalaire, 9)
-                Do
-                    FichierAgent = String.Format("{0:yyyyMMdd}{1:00}", Date.Now, numero)
-                    numero += 1
-                Loop While FichierAgent = refFichierSalaire
-            Else
-                ' On a new day the counter restarts at 01.
-                FichierAgent = String.Format("{0:yyyyMMdd}{1:00}", Date.Now, 1)
-            End If
+                    ' The part after the first eight characters is the day's counter. The loop moves
+                    ' past the stored value, so a stored counter of 03 yields 04. Past 99 the "00"
+                    ' format widens to three digits. A non-numeric suffix throws on the Integer
+                    ' conversion.
+                    Dim numero As Integer = Mid(refFichierSalaire, 9)
+                    Do
+                        FichierAgent = String.Format("{0:yyyyMMdd}{1:00}", Date.Now, numero)
+                        numero += 1
+                    Loop While FichierAgent = refFichierSalaire
+                Else
+                    ' On a new day the counter restarts at 01.
+                    FichierAgent = String.Format("{0:yyyyMMdd}{1:00}", Date.Now, 1)
+                End If
 
-            'changement de la référence du fichier
-            ParametresEtTypes.SetTexteParametre("RefFichier", FichierAgent)
+                'changement de la référence du fichier
+                ParametresEtTypes.SetTexteParametre("RefFichier", FichierAgent)
 
-            ' The reference is saved just above, before any agent line is written, so a failure
-            ' during the write still uses up that number.
-            sw.Write(FichierAgent)
+                ' The reference is saved just above, before any agent line is written, so a failure
+                ' during the write still uses up that number.
+                sw.Write(FichierAgent)
 
-            sw.Write(ParametresEtTypes.completerTexte(txtCodeSociete.Text, 4))
-            sw.Write(sw.NewLine)
-            ' Agent lines come from the Agents table of the dataset, in table order.
-            For compteur As Integer = 0 To ma.Count - 1
-                Dim rowFichierAgent As DsGestionVirements.AgentsRow = ma.Rows(compteur)
-                'ecriture des agents
-                sw.Write("22")
-                sw.Write(ParametresEtTypes.completerTexte(rowFichierAgent.Matricule, 5))
-                sw.Write(ParametresEtTypes.completerTexte(rowFichierAgent.Nom, 15))
-                sw.Write(ParametresEtTypes.completerTexte(rowFichierAgent.Prenom, 15))
-                ' These eight blanks keep the following fields at their fixed offsets.
-                sw.Write("        ")
-                sw.Write(ParametresEtTypes.completerTexte(rowFichierAgent.LieuNaissance, 20))
-                sw.Write(ParametresEtTypes.completerTexte(rowFichierAgent.Nationalite, 15))
-                sw.Write(ParametresEtTypes.completerTexte(rowFichierAgent.CIN, 15))
-                sw.Write(ParametresEtTypes.completerTexte(rowFichierAgent.Adresse, 50))
-                sw.Write(ParametresEtTypes.completerTexte("", 60))
-                sw.Write(ParametresEtTypes.completerTexte(rowFichierAgent.Tel, 15))
-                sw.Write(ParametresEtTypes.completerTexte(rowFichierAgent.Fonction, 15))
-                sw.Write(rowFichierAgent.CodeOp)
-                ' From here refFichierSalaire holds the formatted amount, not the file reference.
-                refFichierSalaire = ParametresEtTypes.completerMontant(rowFichierAgent.Montant, 16)
-                sw.Write(refFichierSalaire)
-                ' The total adds the raw Montant values, not the padded text.
-                sommeMontant += rowFichierAgent.Montant
-
+                sw.Write(ParametresEtTypes.completerTexte(txtCodeSociete.Text, 4))
                 sw.Write(sw.NewLine)
-            Next
-            sw.Write("99")
-            ' The count is zero-padded to 4 digits and widens above 9999, which shifts the total
-            ' that follows.
-            sw.Write(Format(ma.Count, "0000"))
-            sw.Write(ParametresEtTypes.completerMontant(sommeMontant, 16))
-            sw.Close()
+                ' Agent lines come from the Agents table of the dataset, in table order.
+                For compteur As Integer = 0 To ma.Count - 1
+                    Dim rowFichierAgent As DsGestionVirements.AgentsRow = ma.Rows(compteur)
+                    'ecriture des agents
+                    sw.Write("22")
+                    sw.Write(ParametresEtTypes.completerTexte(rowFichierAgent.Matricule, 5))
+                    sw.Write(ParametresEtTypes.completerTexte(rowFichierAgent.Nom, 15))
+                    sw.Write(ParametresEtTypes.completerTexte(rowFichierAgent.Prenom, 15))
+                    ' These eight blanks keep the following fields at their fixed offsets.
+                    sw.Write("        ")
+                    sw.Write(ParametresEtTypes.completerTexte(rowFichierAgent.LieuNaissance, 20))
+                    sw.Write(ParametresEtTypes.completerTexte(rowFichierAgent.Nationalite, 15))
+                    sw.Write(ParametresEtTypes.completerTexte(rowFichierAgent.CIN, 15))
+                    sw.Write(ParametresEtTypes.completerTexte(rowFichierAgent.Adresse, 50))
+                    sw.Write(ParametresEtTypes.completerTexte("", 60))
+                    sw.Write(ParametresEtTypes.completerTexte(rowFichierAgent.Tel, 15))
+                    sw.Write(ParametresEtTypes.completerTexte(rowFichierAgent.Fonction, 15))
+                    sw.Write(rowFichierAgent.CodeOp)
+                    ' From here refFichierSalaire holds the formatted amount, not the file reference.
+                    refFichierSalaire = ParametresEtTypes.completerMontant(rowFichierAgent.Montant, 16)
+                    sw.Write(refFichierSalaire)
+                    ' The total adds the raw Montant values, not the padded text.
+                    sommeMontant += rowFichierAgent.Montant
+
+                    sw.Write(sw.NewLine)
+                Next
+                sw.Write("99")
+                ' The count is zero-padded to 4 digits and widens above 9999, which shifts the total
+                ' that follows.
+                sw.Write(Format(ma.Count, "0000"))
+                sw.Write(ParametresEtTypes.completerMontant(sommeMontant, 16))
+            Finally
+                sw.Close()
+            End Try
             MsgBox("Fichier Agent Exporté avec succès.")
 
         End If
