@@ -90,7 +90,8 @@ Public Class ListeAgents
             extension = New FileInfo(OpenExcel.FileName).Extension
 
             If extension.Equals(".xls", StringComparison.CurrentCultureIgnoreCase) Then
-                Dim listeNomDesFeuilles As String() = GetExcelSheetNames(OpenExcel.FileName)
+                ' A file that cannot be read is taken as a workbook with no sheets.
+                Dim listeNomDesFeuilles As String() = If(GetExcelSheetNames(OpenExcel.FileName), New String() {})
                 For Each sheet In listeNomDesFeuilles
                     cmbSheets.Items.Add(sheet)
                 Next

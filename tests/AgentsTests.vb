@@ -8,6 +8,11 @@ Public Class AgentsTests
         ParametresEtTypes.SetTexteParametre("RefFichier", "")
         Dim l As New ListeAgents
         l.Show()
+        ' A file that is not a workbook is taken as one with no sheets.
+        l.OpenExcel.FileName = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", "pasunclasseur.xls")
+        Ui.ValiderFichier("Open")
+        l.btnParcourir.PerformClick()
+        Assert.False(l.cmbSheets.Enabled)
         Dim erreur As String = Nothing, importable As Boolean = True
         For Each fois As Integer In {1, 2}
             GenerationVirements.My.MyProject.Forms.ImporterAgents.OpenExcel.FileName = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", "agents.csv")
