@@ -115,7 +115,7 @@ Public Class ImporterFournisseur
         dtRes.Columns.Add("FaxMandataire2", Type.GetType("System.String"))
         dtRes.Columns.Add("EmailMandataire2", Type.GetType("System.String"))
         dtRes.Columns.Add("CINMandataire2", Type.GetType("System.String"))
-        Dim l As Point = Me.Location
+        Dim initialLocation As Point = Me.Location
         Dim ad As OleDb.OleDbDataAdapter = Nothing
         Dim dt As New DataTable
         Try
@@ -286,14 +286,14 @@ Public Class ImporterFournisseur
             If resp = MsgBoxResult.Ok Then
                 Me.Close()
             ElseIf resp = MsgBoxResult.Cancel Then
-                Me.Location = l
+                Me.Location = initialLocation
             End If
 
         Catch ex As Exception
             ' Any failure shows its message and restores the position. Rows already added to dtRes
             ' stay there until the next click clears it.
             MsgBox(ex.Message)
-            Me.Location = l
+            Me.Location = initialLocation
         Finally
             If Not dt Is Nothing Then
                 dt.Dispose()

@@ -139,7 +139,7 @@ Public Class ImporterSalaries
         If Not dtRes.Columns.Contains("NumCompte") Then dtRes.Columns.Add("NumCompte", Type.GetType("System.String"))
 
 
-        Dim lastPosition As Point = Me.Location
+        Dim initialLocation As Point = Me.Location
         Dim ad As OleDb.OleDbDataAdapter = Nothing
         Dim emp As New Data.DataTable
 
@@ -254,12 +254,12 @@ Public Class ImporterSalaries
             If rsult = MsgBoxResult.Ok Then ' ok cmd
                 Me.Close()
             ElseIf rsult = MsgBoxResult.Cancel Then
-                Me.Location = lastPosition
+                Me.Location = initialLocation
             End If
 
         Catch ex As Exception
             MsgBox(ex.Message)
-            Me.Location = lastPosition
+            Me.Location = initialLocation
         Finally
             ' The temporary sheet table is disposed on every path, including errors.
             If Not emp Is Nothing Then emp.Dispose()

@@ -99,7 +99,7 @@ Public Class ImporterTiers
         dtRes.Columns.Add("IdNational", System.Type.GetType("System.String"))
         dtRes.Columns.Add("NumCompte", System.Type.GetType("System.String"))
 
-        Dim posActual As Point = Me.Location
+        Dim initialLocation As Point = Me.Location
         Dim adapter As OleDb.OleDbDataAdapter = Nothing
         Dim integration As DataTable = New DataTable
 
@@ -208,7 +208,7 @@ Public Class ImporterTiers
             vis.dgvData.AutoGenerateColumns = True
             vis.DataBindingSource.DataSource = dtRes
 
-            ' The form moves off-screen while the preview is open. posActual brings it back on
+            ' The form moves off-screen while the preview is open. initialLocation brings it back on
             ' Cancel or on an error.
             Top = 0 - Size.Height
             Left = 0 - Size.Width
@@ -220,12 +220,12 @@ Public Class ImporterTiers
             If res = MsgBoxResult.Ok Then
                 Me.Close()
             ElseIf res = MsgBoxResult.Cancel Then
-                Me.Location = posActual
+                Me.Location = initialLocation
             End If
 
         Catch ex As Exception
             MsgBox(ex.Message)
-            Me.Location = posActual
+            Me.Location = initialLocation
         Finally
             If integration IsNot Nothing Then
                 integration.Dispose()

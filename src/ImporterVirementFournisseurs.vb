@@ -82,7 +82,7 @@ Public Class ImporterVirementFournisseurs
         If Not dtRes.Columns.Contains("NumRemise") Then dtRes.Columns.Add("NumRemise", Type.GetType("System.String"))
         If Not dtRes.Columns.Contains("ReferenceInterne") Then dtRes.Columns.Add("ReferenceInterne", Type.GetType("System.String"))
         If Not dtRes.Columns.Contains("ReferenceCommerciale") Then dtRes.Columns.Add("ReferenceCommerciale", Type.GetType("System.String"))
-        Dim posVisualiseg As Point = Me.Location
+        Dim initialLocation As Point = Me.Location
         Dim dtAdapt As OleDbDataAdapter = Nothing
         Dim dt As New DataTable
         Try
@@ -211,11 +211,11 @@ Public Class ImporterVirementFournisseurs
             If reponse = MsgBoxResult.Ok Then
                 Me.Close()
             ElseIf reponse = MsgBoxResult.Cancel Then
-                Me.Location = posVisualiseg
+                Me.Location = initialLocation
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
-            Me.Location = posVisualiseg
+            Me.Location = initialLocation
         Finally
             ' Only the raw sheet table is disposed. dtRes stays alive because the viewer is bound
             ' to it.

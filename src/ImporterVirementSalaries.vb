@@ -100,7 +100,7 @@ Public Class ImporterVirementSalaries
             dtRes.Columns.Add("Salaire", Type.GetType("System.String"))
         End If
 
-        Dim locationSource As Point = Me.Location
+        Dim initialLocation As Point = Me.Location
         Dim ConnexionExl As OleDbDataAdapter = Nothing
         Dim dtSource As New DataTable
         Try
@@ -258,7 +258,7 @@ Public Class ImporterVirementSalaries
             If retourautorisation = MsgBoxResult.Ok Then
                 Me.Close()
             ElseIf retourautorisation = MsgBoxResult.Cancel Then
-                Me.Location = locationSource
+                Me.Location = initialLocation
 
             End If
 
@@ -266,7 +266,7 @@ Public Class ImporterVirementSalaries
             ProgressBarChargement.Visible = False
             LabelChargement.Visible = False
             MsgBox(ex.Message)
-            Me.Location = locationSource
+            Me.Location = initialLocation
 
         Finally
             ' Only the Excel staging table is disposed. dtRes stays alive because the preview is

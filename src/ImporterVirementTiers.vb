@@ -116,7 +116,7 @@ Public Class ImporterVirementTiers
             dtRes.Columns.Add("ReferenceInterne", Type.GetType("System.String"))
         End If
 
-        Dim latitude As Point = Me.Location
+        Dim initialLocation As Point = Me.Location
 
         Dim adapter As OleDb.OleDbDataAdapter = Nothing
 
@@ -249,12 +249,12 @@ Public Class ImporterVirementTiers
             If res = MsgBoxResult.Ok Then
                 Me.Close()
             ElseIf res = MsgBoxResult.Cancel Then
-                Me.Location = latitude
+                Me.Location = initialLocation
             End If
 
         Catch ex As Exception
             MsgBox(ex.Message)
-            Me.Location = latitude
+            Me.Location = initialLocation
         Finally
             If Not dt Is Nothing Then
                 dt.Dispose()
