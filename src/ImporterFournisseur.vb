@@ -122,7 +122,7 @@ Public Class ImporterFournisseur
 
             'Récupération des données.
             If extension.Equals(".csv", StringComparison.OrdinalIgnoreCase) Then
-                Dim idNational As String, numComptre As String, Banque As String, Telephone As String, Fax As String, _
+                Dim idNational As String, numCompte As String, Banque As String, Telephone As String, Fax As String, _
                      adresseLigne1 As String, adresseLigne2 As String, _
                     nomM1 As String, fonctionM1 As String, telM1 As String, emailM1 As String
                 Dim flToOpen As String = txtPathFile.Text
@@ -140,14 +140,14 @@ Public Class ImporterFournisseur
                         ' the Catch below aborts the whole import.
                         Dim NomFournisseur As String = currentRow(CmbColumnNomFournisseur.SelectedIndex).ToString.Trim(" "c)
                         idNational = currentRow(CmbColumnIdNational.SelectedIndex).ToString.Trim(" "c)
-                        numComptre = currentRow(CmbColumnNumCompte.SelectedIndex).ToString.Trim(" "c)
+                        numCompte = currentRow(CmbColumnNumCompte.SelectedIndex).ToString.Trim(" "c)
                         Dim strNum As String = ""
                         ' Keeps only the digits of the account number. For example, "0012 3456-78"
                         ' becomes "0012345678", and a value with no digits becomes "".
-                        For i As Integer = 0 To numComptre.Length - 1
-                            If IsNumeric(numComptre.Chars(i)) Then strNum += numComptre.Chars(i)
+                        For i As Integer = 0 To numCompte.Length - 1
+                            If IsNumeric(numCompte.Chars(i)) Then strNum += numCompte.Chars(i)
                         Next
-                        numComptre = strNum
+                        numCompte = strNum
                         Telephone = currentRow(CmbColumnTelephone.SelectedIndex).ToString.Trim(" "c)
                         Fax = currentRow(CmbColumnFax.SelectedIndex).ToString.Trim(" "c)
                         adresseLigne1 = currentRow(CmbColumnAdresseLigne1.SelectedIndex).ToString.Trim(" "c)
@@ -164,7 +164,7 @@ Public Class ImporterFournisseur
                         ' holds data.
                         If NomFournisseur.Length > 0 Or _
                             idNational.Length > 0 Or _
-                            numComptre.Length > 0 Or _
+                            numCompte.Length > 0 Or _
                             Fax.Length > 0 Or _
                              adresseLigne1.Length > 0 Or _
                               adresseLigne2.Length > 0 Or _
@@ -179,7 +179,7 @@ Public Class ImporterFournisseur
                             ' "Capital" gives SelectedIndex 3 and reads field 2. The slot order in
                             ' elts must match the dtRes columns; slots 6, 9, 13 and 15 to 21 stay
                             ' "" unless their optional combo is set.
-                            Dim elts As String() = {NomFournisseur, idNational, numComptre, Banque, Telephone, Fax, "", _
+                            Dim elts As String() = {NomFournisseur, idNational, numCompte, Banque, Telephone, Fax, "", _
                                                     adresseLigne1, adresseLigne2, "", nomM1, fonctionM1, telM1, "", _
                                                     emailM1, "", "", "", "", "", "", ""}
 
@@ -201,7 +201,7 @@ Public Class ImporterFournisseur
                     End While
                 End Using
             ElseIf extension.Equals(".xls", StringComparison.OrdinalIgnoreCase) Then
-                Dim nomFournisseur As String, idNational As String, numComptre As String, Banque As String, Telephone As String, Fax As String, _
+                Dim nomFournisseur As String, idNational As String, numCompte As String, Banque As String, Telephone As String, Fax As String, _
                      adresseLigne1 As String, adresseLigne2 As String, _
                     nomM1 As String, fonctionM1 As String, telM1 As String, emailM1 As String
 
@@ -219,12 +219,12 @@ Public Class ImporterFournisseur
                     ' text is skipped by the IsNullOrEmpty checks below.
                     nomFournisseur = ligne.Item(CmbColumnNomFournisseur.Text).ToString.Trim(" "c)
                     idNational = ligne.Item(CmbColumnIdNational.Text).ToString.Trim(" "c)
-                    numComptre = ligne.Item(CmbColumnNumCompte.Text).ToString.Trim(" "c)
+                    numCompte = ligne.Item(CmbColumnNumCompte.Text).ToString.Trim(" "c)
                     Dim strNum As String = ""
-                    For i As Integer = 0 To numComptre.Length - 1
-                        If IsNumeric(numComptre.Chars(i)) Then strNum += numComptre.Chars(i)
+                    For i As Integer = 0 To numCompte.Length - 1
+                        If IsNumeric(numCompte.Chars(i)) Then strNum += numCompte.Chars(i)
                     Next
-                    numComptre = strNum
+                    numCompte = strNum
                     Telephone = ligne.Item(CmbColumnTelephone.Text).ToString.Trim(" "c)
                     Fax = ligne.Item(CmbColumnFax.Text).ToString.Trim(" "c)
                     adresseLigne1 = ligne.Item(CmbColumnAdresseLigne1.Text).ToString.Trim(" "c)
@@ -237,7 +237,7 @@ Public Class ImporterFournisseur
 
                     If nomFournisseur.Length > 0 Or _
                             idNational.Length > 0 Or _
-                            numComptre.Length > 0 Or _
+                            numCompte.Length > 0 Or _
                             Fax.Length > 0 Or _
                              adresseLigne1.Length > 0 Or _
                               adresseLigne2.Length > 0 Or _
@@ -247,7 +247,7 @@ Public Class ImporterFournisseur
                                telM1.Length > 0 Or _
                                emailM1.Length > 0 Then
 
-                        Dim elts As String() = {nomFournisseur, idNational, numComptre, Banque, Telephone, Fax, "", _
+                        Dim elts As String() = {nomFournisseur, idNational, numCompte, Banque, Telephone, Fax, "", _
                                                     adresseLigne1, adresseLigne2, "", nomM1, fonctionM1, telM1, "", _
                                                     emailM1, "", "", "", "", "", "", ""}
 

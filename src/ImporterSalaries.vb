@@ -61,10 +61,10 @@ Public Class ImporterSalaries
                 ' A CSV file has no sheets. Its header row alone supplies the column choices.
                 Me.cmbSheets.Enabled = False
                 Dim chm As String = Me.OpenExcel.FileName
-                Dim dlmtr As String = ";"
+                Dim delimiteur As String = ";"
 
                 Using MyReader As New TextFieldParser(chm)
-                    MyReader.SetDelimiters(dlmtr)
+                    MyReader.SetDelimiters(delimiteur)
                     ' Combo order follows this header, and the CSV import relies on that same
                     ' order to index each data row.
                     ' An empty file has no header line, and so no columns.
@@ -151,10 +151,10 @@ Public Class ImporterSalaries
 
             If extension.Equals(".csv", StringComparison.OrdinalIgnoreCase) Then
                 Dim chm As String = Me.txtPathFile.Text
-                Dim dlmtr As String = ";"
+                Dim delimiteur As String = ";"
 
                 Using MyReader As New TextFieldParser(chm)
-                    MyReader.SetDelimiters(dlmtr)
+                    MyReader.SetDelimiters(delimiteur)
                     ' This first read consumes the header row, which only fed the column lists, so
                     ' the loop starts at the first data row.
                     Dim currentRow() As String = MyReader.ReadFields()
@@ -248,12 +248,12 @@ Public Class ImporterSalaries
             Me.Top = 0 - Me.Size.Height
             Me.Left = 0 - Me.Size.Width
 
-            Dim rsult As MsgBoxResult = frmV.ShowDialog()
+            Dim res As MsgBoxResult = frmV.ShowDialog()
             frmV.Dispose()
             ' Ok from the viewer ends the import and closes this form.
-            If rsult = MsgBoxResult.Ok Then ' ok cmd
+            If res = MsgBoxResult.Ok Then ' ok cmd
                 Me.Close()
-            ElseIf rsult = MsgBoxResult.Cancel Then
+            ElseIf res = MsgBoxResult.Cancel Then
                 Me.Location = initialLocation
             End If
 

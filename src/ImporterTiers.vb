@@ -114,9 +114,9 @@ Public Class ImporterTiers
 
                 Dim ligne As String()
                 Dim nomtiers As String
-                Dim nid As String
-                Dim numrc As String
-                Dim numrc_ As String
+                Dim idNational As String
+                Dim numCompte As String
+                Dim chiffres As String
                 Dim i As Integer
 
                 Try
@@ -134,26 +134,26 @@ Public Class ImporterTiers
                         nomtiers = SansAccent(ligne(CmbColumnNomTiers.SelectedIndex)).ToString.Trim(" ")
 
                         If Not String.IsNullOrEmpty(CmbColumnIdNational.Text) Then
-                            nid = SansAccent(ligne(CmbColumnIdNational.SelectedIndex - 1).ToString.Trim(" "))
+                            idNational = SansAccent(ligne(CmbColumnIdNational.SelectedIndex - 1).ToString.Trim(" "))
                         Else
-                            nid = ""
+                            idNational = ""
                         End If
 
-                        numrc = SansAccent(ligne(CmbColumnNumCompte.SelectedIndex).ToString.Trim(" "))
-                        numrc_ = ""
+                        numCompte = SansAccent(ligne(CmbColumnNumCompte.SelectedIndex).ToString.Trim(" "))
+                        chiffres = ""
                         ' Keeps only the characters IsNumeric accepts, so spaces and dashes drop
                         ' out: "12 345-67" gives "1234567".
-                        For i = 0 To numrc.Length - 1
-                            If IsNumeric(numrc(i)) Then
-                                numrc_ = numrc_ & numrc(i)
+                        For i = 0 To numCompte.Length - 1
+                            If IsNumeric(numCompte(i)) Then
+                                chiffres = chiffres & numCompte(i)
                             End If
                         Next
 
-                        numrc = numrc_
+                        numCompte = chiffres
                         ' A row with neither a name nor an account number, such as a blank line,
                         ' is left out.
-                        If nomtiers.Length > 0 Or numrc.Length > 0 Then
-                            dtRes.Rows.Add(nomtiers, nid, numrc)
+                        If nomtiers.Length > 0 Or numCompte.Length > 0 Then
+                            dtRes.Rows.Add(nomtiers, idNational, numCompte)
                         End If
                     End While
                 Finally
@@ -165,9 +165,9 @@ Public Class ImporterTiers
             ElseIf extension.Equals(".xls", StringComparison.OrdinalIgnoreCase) Then
 
                 Dim nomtiers As String
-                Dim nid As String
-                Dim numrc As String
-                Dim numrc_ As String
+                Dim idNational As String
+                Dim numCompte As String
+                Dim chiffres As String
                 Dim strCon As String
                 ' Jet reads the first sheet row as column names, so cells below are looked up by
                 ' the header text chosen in the combos.
@@ -182,22 +182,22 @@ Public Class ImporterTiers
                     nomtiers = row(CmbColumnNomTiers.Text).ToString.Trim(" ")
 
                     If Not String.IsNullOrEmpty(CmbColumnIdNational.Text) Then
-                        nid = row(CmbColumnIdNational.Text).ToString.Trim(" ")
+                        idNational = row(CmbColumnIdNational.Text).ToString.Trim(" ")
                     Else
-                        nid = ""
+                        idNational = ""
                     End If
 
-                    numrc = row(CmbColumnNumCompte.Text).ToString.Trim(" ")
-                    numrc_ = ""
-                    For i = 0 To numrc.Length - 1
-                        If IsNumeric(numrc(i)) Then
-                            numrc_ = numrc_ & numrc(i)
+                    numCompte = row(CmbColumnNumCompte.Text).ToString.Trim(" ")
+                    chiffres = ""
+                    For i = 0 To numCompte.Length - 1
+                        If IsNumeric(numCompte(i)) Then
+                            chiffres = chiffres & numCompte(i)
                         End If
                     Next
 
-                    numrc = numrc_
-                    If numrc.Length > 0 Or nomtiers.Length > 0 Then
-                        dtRes.Rows.Add(nomtiers, nid, numrc)
+                    numCompte = chiffres
+                    If numCompte.Length > 0 Or nomtiers.Length > 0 Then
+                        dtRes.Rows.Add(nomtiers, idNational, numCompte)
                     End If
                 Next
             End If

@@ -25,12 +25,12 @@ Public Class ImporterVirementFournisseurs
                 ' Fields are split on semicolons only.
                 Dim path As String = OpenExcel.FileName, temp As String(), delimiter As String = ";"
 
-                Using TextFieldParser As New TextFieldParser(path)
-                    TextFieldParser.SetDelimiters(delimiter)
+                Using MyReader As New TextFieldParser(path)
+                    MyReader.SetDelimiters(delimiter)
                     ' The header line fills the lists, so for the required columns SelectedIndex
                     ' equals the field position in each data line.
                     ' An empty file has no header line, and so no columns.
-                    temp = If(TextFieldParser.ReadFields(), New String() {})
+                    temp = If(MyReader.ReadFields(), New String() {})
                     For Each obj As Control In Me.GbColonne.Controls
                         If TypeOf obj Is ComboBox Then
                             Dim cmb As ComboBox = obj
@@ -87,24 +87,24 @@ Public Class ImporterVirementFournisseurs
         Dim dt As New DataTable
         Try
             If extension.Equals(".csv", StringComparison.OrdinalIgnoreCase) Then
-                Dim path As String = txtPathFile.Text, nameFournisseur As String, numComte As String, montant As String, dateEcheance As String, numRemise As String, refInterne As String, refCommercial As String, virgule As String = ";"
+                Dim path As String = txtPathFile.Text, nameFournisseur As String, numCompte As String, montant As String, dateEcheance As String, numRemise As String, refInterne As String, refCommercial As String, delimiter As String = ";"
 
-                Using TextFieldParser As New TextFieldParser(path)
-                    TextFieldParser.SetDelimiters(virgule)
+                Using MyReader As New TextFieldParser(path)
+                    MyReader.SetDelimiters(delimiter)
                     ' Reads the header line and drops it, so the loop only sees data lines.
-                    Dim temp As String() = TextFieldParser.ReadFields()
-                    While Not TextFieldParser.EndOfData
+                    Dim temp As String() = MyReader.ReadFields()
+                    While Not MyReader.EndOfData
 
-                        temp = TextFieldParser.ReadFields
+                        temp = MyReader.ReadFields
                         nameFournisseur = ParametresEtTypes.SansAccent(temp(Me.CmbColumnNomFournisseur.SelectedIndex).ToString().Trim(" "))
 
-                        numComte = temp(Me.CmbColumnNumCompte.SelectedIndex).ToString()
+                        numCompte = temp(Me.CmbColumnNumCompte.SelectedIndex).ToString()
                         Dim num As String = ""
                         ' Keeps only the digits. Example: "12 34-56" becomes "123456".
-                        For i As Integer = 0 To numComte.Length - 1
-                            If IsNumeric(numComte(i)) Then num &= numComte(i)
+                        For i As Integer = 0 To numCompte.Length - 1
+                            If IsNumeric(numCompte(i)) Then num &= numCompte(i)
                         Next
-                        numComte = num
+                        numCompte = num
 
                         montant = temp(Me.CmbColumnMontant.SelectedIndex).ToString().Trim(" ")
                         dateEcheance = temp(Me.CmbColumnDateEcheance.SelectedIndex).ToString().Trim(" ")
@@ -136,10 +136,10 @@ Public Class ImporterVirementFournisseurs
                         ' Lines whose four required values are all empty are skipped. The optional
                         ' references do not count toward keeping a line.
                         If nameFournisseur.Length > 0 Or _
-                            numComte.Length > 0 Or _
+                            numCompte.Length > 0 Or _
                             montant.Length > 0 Or _
                             dateEcheance.Length > 0 Then
-                            dtRes.Rows.Add(nameFournisseur, numComte, montant, dateEcheance, numRemise, refInterne, refCommercial)
+                            dtRes.Rows.Add(nameFournisseur, numCompte, montant, dateEcheance, numRemise, refInterne, refCommercial)
                         End If
                     End While
                 End Using
@@ -151,16 +151,16 @@ Public Class ImporterVirementFournisseurs
                 dtAdapt = New OleDbDataAdapter(String.Format("select * from [{0}]", cmbSheets.Text), connexion)
                 dtAdapt.Fill(dt)
 
-                Dim nameFournisseur As String, numComte As String, montant As String, dateEcheance As String, numRemise As String, refInterne As String, refCommercial As String
+                Dim nameFournisseur As String, numCompte As String, montant As String, dateEcheance As String, numRemise As String, refInterne As String, refCommercial As String
 
                 For Each row As DataRow In dt.Rows
                     nameFournisseur = ParametresEtTypes.SansAccent(row(Me.CmbColumnNomFournisseur.Text).ToString().Trim(" "))
-                    numComte = row(Me.CmbColumnNumCompte.Text).ToString()
+                    numCompte = row(Me.CmbColumnNumCompte.Text).ToString()
                     Dim num As String = ""
-                    For i As Integer = 0 To numComte.Length - 1
-                        If IsNumeric(numComte(i)) Then num &= numComte(i)
+                    For i As Integer = 0 To numCompte.Length - 1
+                        If IsNumeric(numCompte(i)) Then num &= numCompte(i)
                     Next
-                    numComte = num
+                    numCompte = num
                     montant = row(Me.CmbColumnMontant.Text).ToString().Trim(" ")
                     dateEcheance = row(Me.CmbColumnDateEcheance.Text).ToString().Trim(" ")
 
@@ -185,10 +185,10 @@ Public Class ImporterVirementFournisseurs
                     End If
 
                     If nameFournisseur.Length > 0 Or _
-                            numComte.Length > 0 Or _
+                            numCompte.Length > 0 Or _
                             montant.Length > 0 Or _
                             dateEcheance.Length > 0 Then
-                        dtRes.Rows.Add(nameFournisseur, numComte, montant, dateEcheance, numRemise, refInterne, refCommercial)
+                        dtRes.Rows.Add(nameFournisseur, numCompte, montant, dateEcheance, numRemise, refInterne, refCommercial)
                     End If
                 Next
             End If

@@ -101,7 +101,7 @@ Public Class ImporterVirementSalaries
         End If
 
         Dim initialLocation As Point = Me.Location
-        Dim ConnexionExl As OleDbDataAdapter = Nothing
+        Dim adapter As OleDbDataAdapter = Nothing
         Dim dtSource As New DataTable
         Try
             If extension.Equals(".csv", StringComparison.OrdinalIgnoreCase) Then
@@ -188,8 +188,8 @@ Public Class ImporterVirementSalaries
                 ' the first sheet row as column names, which is why the combos hold header names.
                 strConnexionToExcel = String.Format("Provider=Microsoft.Jet.OLEDB.4.0;Data Source={0};Extended Properties=Excel 8.0;", txtPathFile.Text)
 
-                ConnexionExl = New OleDbDataAdapter(String.Format("select * from [{0}]", cmbSheets.Text), strConnexionToExcel)
-                ConnexionExl.Fill(dtSource)
+                adapter = New OleDbDataAdapter(String.Format("select * from [{0}]", cmbSheets.Text), strConnexionToExcel)
+                adapter.Fill(dtSource)
 
                 For Each drSource As DataRow In dtSource.Rows
 
@@ -253,11 +253,11 @@ Public Class ImporterVirementSalaries
             Me.Top = 0 - Me.Size.Height
             Me.Left = 0 - Me.Size.Width
 
-            Dim retourautorisation As MsgBoxResult = frm.ShowDialog
+            Dim res As MsgBoxResult = frm.ShowDialog
             frm.Dispose()
-            If retourautorisation = MsgBoxResult.Ok Then
+            If res = MsgBoxResult.Ok Then
                 Me.Close()
-            ElseIf retourautorisation = MsgBoxResult.Cancel Then
+            ElseIf res = MsgBoxResult.Cancel Then
                 Me.Location = initialLocation
 
             End If

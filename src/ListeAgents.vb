@@ -110,9 +110,9 @@ Public Class ListeAgents
                 ' A CSV has no sheets. Its first line supplies the column choices.
                 cmbSheets.Enabled = False
                 Dim file As String = OpenExcel.FileName
-                Dim fieldText As String = ";"
+                Dim delimiteur As String = ";"
                 Using parser As New Microsoft.VisualBasic.FileIO.TextFieldParser(file)
-                    parser.SetDelimiters(fieldText)
+                    parser.SetDelimiters(delimiteur)
                     ' An empty file has no header line, and so no columns.
                     Dim currentRow As String() = If(parser.ReadFields, New String() {})
                     For Each combo As Control In GbColonne.Controls
