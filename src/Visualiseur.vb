@@ -1181,12 +1181,10 @@ Public Class Visualiseur
     Private Sub dgvData_CellEndEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvData.CellEndEdit
         Try
 
-            Dim myObj, myerror As Object
-            myerror = Nothing
+            Dim aRetirer As Alert, autreCellule As DataGridViewCell
             Dim cell As DataGridViewCell = dgvData.Rows(e.RowIndex).Cells(e.ColumnIndex)
 
             Dim colone As String = dgvData.Columns(e.ColumnIndex).Name
-            myObj = Nothing
             Dim alert As Alert = Nothing
             If colone = "NumCompte" Then
 
@@ -1216,30 +1214,30 @@ Public Class Visualiseur
                 ' CodeOp and Montant are validated as a pair. When the code passes against the
                 ' amount and the amount itself parses, any error still shown on Montant is cleared
                 ' and its alert removed, since that error may have come from the pairing rule.
-                myerror = dgvData.Rows(e.RowIndex).Cells("Montant")
-                alert = Me.VerifierCodeOp(cell, myerror)
+                autreCellule = dgvData.Rows(e.RowIndex).Cells("Montant")
+                alert = Me.VerifierCodeOp(cell, autreCellule)
                 If (alert Is Nothing) Then
-                    alert = Me.VerifierMontant(myerror)
-                    If (alert Is Nothing) And (myerror.ErrorText <> "") Then
-                        myerror.ErrorText = ""
-                        myerror.Style.BackColor = Color.White
-                        myerror.ToolTipText = ""
+                    alert = Me.VerifierMontant(autreCellule)
+                    If (alert Is Nothing) And (autreCellule.ErrorText <> "") Then
+                        autreCellule.ErrorText = ""
+                        autreCellule.Style.BackColor = Color.White
+                        autreCellule.ToolTipText = ""
 
                         Dim errText As String = ""
                         Dim row As DataGridViewRow = dgvData.Rows(e.RowIndex)
 
                         For i As Integer = 0 To dgvData.Columns.Count - 1
 
-                            myerror = row.Cells(i)
-                            If myerror.ErrorText <> "" Then errText += myerror.ErrorText + vbCrLf
+                            autreCellule = row.Cells(i)
+                            If autreCellule.ErrorText <> "" Then errText += autreCellule.ErrorText + vbCrLf
 
                         Next
                         row.ErrorText = errText
-                        myObj = New Alert
-                        myObj.colonne = "Montant"
-                        myObj.ligne = myerror.RowIndex
-                        Me.listAvertissement.Remove(myObj)
-                        Me.listErreurs.Remove(myObj)
+                        aRetirer = New Alert
+                        aRetirer.colonne = "Montant"
+                        aRetirer.ligne = autreCellule.RowIndex
+                        Me.listAvertissement.Remove(aRetirer)
+                        Me.listErreurs.Remove(aRetirer)
                     End If
 
                 End If
@@ -1247,33 +1245,33 @@ Public Class Visualiseur
             ElseIf colone = "Montant" Then
                 ' Mirror of the CodeOp case. A valid amount triggers a recheck of CodeOp, and a
                 ' stale error on CodeOp is cleared when the pair now passes.
-                myerror = dgvData.Rows(e.RowIndex).Cells("CodeOp")
+                autreCellule = dgvData.Rows(e.RowIndex).Cells("CodeOp")
                 alert = Me.VerifierMontant(cell)
                 If (alert Is Nothing) Then
 
                     ' VerifierCodeOp can flag either cell. For that reason the painting below uses
                     ' alert.ligne and alert.colonne rather than the edited cell.
-                    alert = Me.VerifierCodeOp(myerror, cell)
-                    If (alert Is Nothing) And (myerror.ErrorText <> "") Then
-                        myerror.ErrorText = ""
-                        myerror.Style.BackColor = Color.White
-                        myerror.ToolTipText = ""
+                    alert = Me.VerifierCodeOp(autreCellule, cell)
+                    If (alert Is Nothing) And (autreCellule.ErrorText <> "") Then
+                        autreCellule.ErrorText = ""
+                        autreCellule.Style.BackColor = Color.White
+                        autreCellule.ToolTipText = ""
 
                         Dim errText As String = ""
                         Dim row As DataGridViewRow = dgvData.Rows(e.RowIndex)
 
                         For i As Integer = 0 To dgvData.Columns.Count - 1
 
-                            myerror = row.Cells(i)
-                            If myerror.ErrorText <> "" Then errText += myerror.ErrorText + vbCrLf
+                            autreCellule = row.Cells(i)
+                            If autreCellule.ErrorText <> "" Then errText += autreCellule.ErrorText + vbCrLf
 
                         Next
                         row.ErrorText = errText
-                        myObj = New Alert
-                        myObj.colonne = "CodeOp"
-                        myObj.ligne = myerror.RowIndex
-                        Me.listAvertissement.Remove(myObj)
-                        Me.listErreurs.Remove(myObj)
+                        aRetirer = New Alert
+                        aRetirer.colonne = "CodeOp"
+                        aRetirer.ligne = autreCellule.RowIndex
+                        Me.listAvertissement.Remove(aRetirer)
+                        Me.listErreurs.Remove(aRetirer)
                     End If
                 End If
 
@@ -1338,11 +1336,11 @@ Public Class Visualiseur
                 cell.ErrorText = ""
                 cell.Style.BackColor = Color.White
                 cell.ToolTipText = ""
-                myObj = New Alert
-                myObj.colonne = colone
-                myObj.ligne = e.RowIndex
-                Me.listAvertissement.Remove(myObj)
-                Me.listErreurs.Remove(myObj)
+                aRetirer = New Alert
+                aRetirer.colonne = colone
+                aRetirer.ligne = e.RowIndex
+                Me.listAvertissement.Remove(aRetirer)
+                Me.listErreurs.Remove(aRetirer)
             End If
 
             If alert Is Nothing Then
