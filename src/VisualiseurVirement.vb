@@ -110,7 +110,7 @@ Public Class VisualiseurVirement
                 Return SetErreur(cell, "Numéro de compte incorrect.")
             Else
                 Dim da As New GenerationVirements.DsGestionVirementsTableAdapters.QueriesTableAdapter
-                Dim id As Nullable(Of Integer) = CType(da.getIdFournisseur(cell.Value.ToString()), Nullable(Of Integer))
+                Dim id As Nullable(Of Integer) = da.getIdFournisseur(cell.Value.ToString())
                 If id.HasValue Then
                     ' Supplier import always looks up the FournisseurRow by this Tag. An unknown
                     ' account is an error, so import can only be enabled once every row has its
@@ -188,7 +188,7 @@ Public Class VisualiseurVirement
 
                 ' The lookup runs for every row, whatever VerifierNumCompte returned, and Statut
                 ' is always set to "Existant" or "Nouveau".
-                Dim idTiers As Nullable(Of Integer) = CType(da.getIdTiers(cell.Value.ToString()), Nullable(Of Integer))
+                Dim idTiers As Nullable(Of Integer) = da.getIdTiers(cell.Value.ToString())
                 If idTiers.HasValue Then
                     ' Importation uses the id stored on the NomTiers Tag to find existing tiers.
                     ' Rows marked "Existant" must keep this Tag until import.
@@ -405,7 +405,7 @@ Public Class VisualiseurVirement
             ' Rounds to two decimals with no digit grouping, so the text converts back to Double.
             ' A mismatch means more than two decimals: 12.345 becomes 12.35 and fails, while 12.5
             ' becomes 12.50 and passes.
-            Dim m As Double = CType(FormatNumber(montant, 2, 0, 0, 0), Double)
+            Dim m As Double = CType(FormatNumber(montant, 2, TriState.False, TriState.False, TriState.False), Double)
             ' The cell is rewritten with the parsed number before the decimal check, so the grid
             ' shows the normalized value even when the check fails.
             majvalue(cell, "Value", montant.ToString())
@@ -571,7 +571,7 @@ Public Class VisualiseurVirement
         ElseIf Me.Tag = "Salaries" Then
 
             Try
-                Dim dtSarl As DsGestionVirements.SalarieDataTable = Me.DsGestionVirements.Salarie
+                Dim dtSalarie As DsGestionVirements.SalarieDataTable = Me.DsGestionVirements.Salarie
                 Dim dtVCSL As DsGestionVirements.VirementSalarieDataTable = Me.DsGestionVirements.VirementSalarie
                 Dim da As New GenerationVirements.DsGestionVirementsTableAdapters.QueriesTableAdapter
                 Dim nextNumVirement As String = Me.rowLotVSalarie.NbrVirements
@@ -589,15 +589,15 @@ Public Class VisualiseurVirement
 
                         If row.Cells("Statut").Value.Equals("Nouveau") Then
                             nextNumSalarie += 1
-                            rowsal = dtSarl.NewSalarieRow
+                            rowsal = dtSalarie.NewSalarieRow
                             rowsal.NumSalarie = nextNumSalarie
                             rowsal.NomEtPrenom = row.Cells("NomEtPrenom").Value.ToString()
                             rowsal.CIN = row.Cells("CIN").Value.ToString()
                             rowsal.Matricule = row.Cells("Matricule").Value.ToString()
                             rowsal.NumCompte = row.Cells("NumCompte").Value.ToString()
-                            dtSarl.AddSalarieRow(rowsal)
+                            dtSalarie.AddSalarieRow(rowsal)
                         Else
-                            rowsal = dtSarl.FindByID(CInt(row.Cells("NomEtPrenom").Tag))
+                            rowsal = dtSalarie.FindByID(CInt(row.Cells("NomEtPrenom").Tag))
                         End If
 
                         nextNumVirement = CDbl(nextNumVirement) + 1
