@@ -27,7 +27,7 @@ Public Class GenerateurFichierAgents
         Next
         If Message <> "" Then
             Message = "Veillez revoir les agents dont le numéro est : " & Message
-            Message = "Les champs -Nom et Prénom- -CIN- et -Matricule- sont Obligatoires pour la génération du fichier agent." & Chr(13) & Chr(10) & Message
+            Message = "Les champs -Nom et Prénom- -CIN- et -Matricule- sont Obligatoires pour la génération du fichier agent." & vbNewLine & Message
         End If
         Return Message
     End Function
@@ -244,9 +244,6 @@ Public Class GenerateurFichierAgents
             MsgBox(Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Génération du fichier agent")
             Exit Sub
         End If
-        'Instancier le gestionnaire d'infos Objet
-        'Les infos proviennent d'une Base de données
-        Dim ta As New DsGestionVirementsTableAdapters.QueriesTableAdapter
         'Récupère le nom du fichier
         Dim saveFile As String = "Fichier_Agent_" & txtCodeSociete.Text & "_" & Format(Date.Now, "yyyyMMdd") & ".txt"
         ExportSaveFileDialog.FileName = saveFile
@@ -259,40 +256,40 @@ Public Class GenerateurFichierAgents
             saveFile = ExportSaveFileDialog.FileName
             ' FileMode.Create overwrites any existing file with the same name.
             Dim FichierAgent As New FileStream(saveFile, FileMode.Create)
-            Dim fichierTraduisant As New StreamWriter(FichierAgent)
+            Dim sw As New StreamWriter(FichierAgent)
             Dim data As String
             'Une variable seulement pour augmenter la lisibilité du code
             For i As Integer = 0 To dgv.Rows.Count - 1
                 Dim ligne As DataGridViewRow = Me.dgv.Rows(i)
 
                 'Code Société
-                fichierTraduisant.Write(completerTexte(txtCodeSociete.Text, 4))
+                sw.Write(completerTexte(txtCodeSociete.Text, 4))
 
                 'Matricule
                 data = ligne.Cells.Item("Matricule").Value
-                fichierTraduisant.Write(completerTexte(data, 5))
+                sw.Write(completerTexte(data, 5))
 
                 'Nom & Prénom
                 data = completerTexte(ligne.Cells.Item("NomEtPrenom").Value, 30)
                 ' Mid caps the name at 30 characters, so a longer name cannot shift the CIN
                 ' column.
-                fichierTraduisant.Write(Mid(data, 1, 30))
+                sw.Write(Mid(data, 1, 30))
 
                 'CIN
                 data = ligne.Cells.Item("CIN").Value
-                fichierTraduisant.Write(completerTexte(data, 14))
+                sw.Write(completerTexte(data, 14))
 
                 'Matricule Banque
-                fichierTraduisant.Write(completerTexte("", 17))
+                sw.Write(completerTexte("", 17))
 
                 ' No line break follows the last record, so the file does not end with a newline.
                 If i <> dgv.Rows.Count - 1 Then
-                    fichierTraduisant.Write(fichierTraduisant.NewLine)
+                    sw.Write(sw.NewLine)
                 End If
 
             Next
             ' Closing the writer flushes it and also closes the FileStream underneath.
-            fichierTraduisant.Close()
+            sw.Close()
             MsgBox("Fichier Agent Exporté avec succès.")
 
         End If

@@ -176,7 +176,7 @@ Public Class ListeAgents
         Dim errors As String = verifierMatriculeEtCIN()
 
         If errors <> "" Then
-            MsgBox(errors, 48 + 0, "Génération du fichier agent")
+            MsgBox(errors, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Génération du fichier agent")
             Return
         End If
 
@@ -186,10 +186,10 @@ Public Class ListeAgents
         ' Cancelling leaves FileName at the suggested bare name, so nothing is exported. Accepting
         ' sets a full path, which never equals the bare name.
         If FichierAgent <> ExportSaveFileDialog.FileName Then
-            Dim ma As DsGestionVirements.AgentsDataTable = Me.DsGestionVirements.Agents
-            Dim dossierExportation As String = ExportSaveFileDialog.FileName
+            Dim dtAgents As DsGestionVirements.AgentsDataTable = Me.DsGestionVirements.Agents
+            Dim fichierExportation As String = ExportSaveFileDialog.FileName
             ' FileMode.Create overwrites an existing file of the same name.
-            Dim fs As IO.FileStream = New IO.FileStream(dossierExportation, IO.FileMode.Create)
+            Dim fs As IO.FileStream = New IO.FileStream(fichierExportation, IO.FileMode.Create)
             Dim sw As StreamWriter = New StreamWriter(fs)
             ' Finally closes the file even when a line fails, so it is not left locked.
             Try
@@ -227,8 +227,8 @@ Public Class ListeAgents
                 sw.Write(ParametresEtTypes.completerTexte(txtCodeSociete.Text, 4))
                 sw.Write(sw.NewLine)
                 ' Agent lines come from the Agents table of the dataset, in table order.
-                For compteur As Integer = 0 To ma.Count - 1
-                    Dim rowFichierAgent As DsGestionVirements.AgentsRow = ma.Rows(compteur)
+                For compteur As Integer = 0 To dtAgents.Count - 1
+                    Dim rowFichierAgent As DsGestionVirements.AgentsRow = dtAgents.Rows(compteur)
                     'ecriture des agents
                     sw.Write("22")
                     sw.Write(ParametresEtTypes.completerTexte(rowFichierAgent.Matricule, 5))
@@ -255,7 +255,7 @@ Public Class ListeAgents
                 sw.Write("99")
                 ' The count is zero-padded to 4 digits and widens above 9999, which shifts the total
                 ' that follows.
-                sw.Write(Format(ma.Count, "0000"))
+                sw.Write(Format(dtAgents.Count, "0000"))
                 sw.Write(ParametresEtTypes.completerMontant(sommeMontant, 16))
             Finally
                 sw.Close()
