@@ -141,23 +141,23 @@ Public Class ImporterVirementSalaries
 
                         ' The required columns have no empty first item, so SelectedIndex is the
                         ' field index as is.
-                        NomEtPrenom = ParametresEtTypes.SansAccent(CType(currentRow(CmbColumnNomSalarie.SelectedIndex), String).Trim(" "c))
+                        NomEtPrenom = ParametresEtTypes.SansAccent(currentRow(CmbColumnNomSalarie.SelectedIndex).Trim(" "c))
                         If Not String.IsNullOrEmpty(CmbColumnCIN.Text) Then
                             'La premiere entree de la liste est vide
-                            CIN = CType(currentRow(CmbColumnCIN.SelectedIndex - 1), String).Trim(" "c)
+                            CIN = currentRow(CmbColumnCIN.SelectedIndex - 1).Trim(" "c)
                         Else
                             CIN = ""
                         End If
 
                         If Not String.IsNullOrEmpty(CmbColumnMatricule.Text) Then
                             ' Same one-item offset as CIN, because of the leading empty entry.
-                            Matricule = ParametresEtTypes.SansAccent(CType(currentRow(CmbColumnMatricule.SelectedIndex - 1), String).Trim(" "c))
+                            Matricule = ParametresEtTypes.SansAccent(currentRow(CmbColumnMatricule.SelectedIndex - 1).Trim(" "c))
                         Else
                             Matricule = ""
                         End If
 
                         'Numéro de compte : suppression des lettres s présentes
-                        NumCompte = CType(currentRow(CmbColumnNumCompte.SelectedIndex), String).Trim(" "c)
+                        NumCompte = currentRow(CmbColumnNumCompte.SelectedIndex).Trim(" "c)
                         Dim strNumCompte As String = ""
                         ' Only digit characters are kept. For example, "FR76 3000-1" becomes
                         ' "7630001".
@@ -170,7 +170,7 @@ Public Class ImporterVirementSalaries
                         NumCompte = strNumCompte
 
 
-                        Salaire = CType(currentRow(CmbColumnSalaire.SelectedIndex), String).Trim(" "c)
+                        Salaire = currentRow(CmbColumnSalaire.SelectedIndex).Trim(" "c)
 
                         ' A row is kept if the name, salary or account is non-empty. Blank lines
                         ' and lines holding only CIN or Matricule are dropped.

@@ -362,7 +362,7 @@ Public Class ListeFournisseurs
     Private Sub FixNum_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles CapitalSocialTextBox.KeyPress, _
         txtSiege.KeyPress, txtRacine.KeyPress, txtCle.KeyPress, txtCleRIB.KeyPress, txtOrdinal.KeyPress, cmbBanque.KeyPress, cmbVille.KeyPress
         'Eviter toutes autres values que les chiffres,ou la touche effacer 
-        If Not IsNumeric(e.KeyChar) And Not Asc(e.KeyChar) = 8 Then
+        If Not IsNumeric(e.KeyChar) And e.KeyChar <> ControlChars.Back Then
             e.KeyChar = ""
         End If
     End Sub

@@ -15,9 +15,8 @@ Public Class ListeTiers
 
         ' These lengths repeat the MaxLength of each field and the layout of NumCompte.
         If cmbBanque.Text.Length = 3 And cmbVille.Text.Length = 3 And txtSiege.Text.Length = 5 And txtRacine.Text.Length = 6 And txtOrdinal.Text.Length = 3 And txtCle.Text.Length = 2 And txtCleRIB.Text.Length = 2 Then
-            Dim test As Boolean
-            test = ParametresEtTypes.verifierRib(cmbBanque.Text, cmbVille.Text, txtSiege.Text, txtRacine.Text, txtOrdinal.Text, txtCle.Text, txtCleRIB.Text)
-            If Not test Then
+            Dim verifRib As Boolean = ParametresEtTypes.verifierRib(cmbBanque.Text, cmbVille.Text, txtSiege.Text, txtRacine.Text, txtOrdinal.Text, txtCle.Text, txtCleRIB.Text)
+            If Not verifRib Then
                 message += " - le Numéro du compte est erronné."
             End If
         Else
@@ -171,7 +170,7 @@ Public Class ListeTiers
 
     Private Sub FixNum_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cmbVille.KeyPress, cmbBanque.KeyPress, txtSiege.KeyPress, txtRacine.KeyPress, txtOrdinal.KeyPress, txtCle.KeyPress, txtCleRIB.KeyPress
         ' Only digits and backspace (code 8) are let through.
-        If Not IsNumeric(e.KeyChar) And Not Asc(e.KeyChar) = 8 Then e.KeyChar = ""
+        If Not IsNumeric(e.KeyChar) And e.KeyChar <> ControlChars.Back Then e.KeyChar = ""
     End Sub
 
     Private Sub FixNonNum_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
@@ -210,9 +209,8 @@ Public Class ListeTiers
                 End If
             End If
         End If
-        Dim test As Boolean
-        test = ParametresEtTypes.verifierRib(cmbBanque.Text, cmbVille.Text, txtSiege.Text, txtRacine.Text, txtOrdinal.Text, txtCle.Text, txtCleRIB.Text)
-        If Not test Then
+        Dim verifRib As Boolean = ParametresEtTypes.verifierRib(cmbBanque.Text, cmbVille.Text, txtSiege.Text, txtRacine.Text, txtOrdinal.Text, txtCle.Text, txtCleRIB.Text)
+        If Not verifRib Then
             ErrorProvider1.SetError(txtCleRIB, "Numéro de compte erronné")
         Else
             ErrorProvider1.SetError(txtCleRIB, "")

@@ -505,7 +505,7 @@ Module ParametresEtTypes
 
         ' Only the index column gets a value. The file written therefore holds one row with no
         ' settings, while the schema file keeps every column.
-        dt.Rows.Add(New String() {CStr(0)})
+        dt.Rows.Add(New String() {"0"})
         ' DataTable.WriteXml throws when the table has no name.
         dt.TableName = "parametres"
         dt.WriteXml(My.Application.Info.DirectoryPath & "\parametres.xml")
