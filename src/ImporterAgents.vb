@@ -6,10 +6,10 @@ Public Class ImporterAgents
     Private dtRes As New DataTable
     Private extension As String
 
-    Private Sub btnParcourir_Click(ByVal sender As [Object], ByVal e As System.EventArgs) Handles btnParcourir.Click
+    Private Sub btnParcourir_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnParcourir.Click
         ' DialogResult.OK and Cancel have the same numeric values as MsgBoxResult.Ok and Cancel,
-        ' so the cast compares correctly.
-        Dim dlgRes As MsgBoxResult = CType(OpenExcel.ShowDialog(), MsgBoxResult)
+        ' so the conversion compares correctly.
+        Dim dlgRes As MsgBoxResult = OpenExcel.ShowDialog()
         If dlgRes = MsgBoxResult.Ok Then
 
             Me.cmbSheets.Items.Clear()
@@ -159,10 +159,10 @@ Public Class ImporterAgents
 
             ElseIf extension.Equals(".xls", StringComparison.OrdinalIgnoreCase) Then
 
-                Dim cs As String = [String].Format("Provider=Microsoft.Jet.OLEDB.4.0;Data Source={0};Extended Properties=Excel 8.0;", Me.txtPathFile.Text)
+                Dim cs As String = String.Format("Provider=Microsoft.Jet.OLEDB.4.0;Data Source={0};Extended Properties=Excel 8.0;", Me.txtPathFile.Text)
                 ' Closing brackets are removed so the sheet name cannot end the bracketed table
                 ' name early.
-                adp = New OleDbDataAdapter([String].Format("select * from [{0}]", Me.cmbSheets.Text.Replace("]", "")), cs)
+                adp = New OleDbDataAdapter(String.Format("select * from [{0}]", Me.cmbSheets.Text.Replace("]", "")), cs)
                 adp.Fill(dtView)
 
                 For Each drView As DataRow In dtView.Rows
@@ -207,7 +207,7 @@ Public Class ImporterAgents
             Me.Top = 0 - Me.Size.Height
             Me.Left = 0 - Me.Size.Width
 
-            dlgRes = CType(frm.ShowDialog(), MsgBoxResult)
+            dlgRes = frm.ShowDialog()
             frm.Dispose()
 
             If dlgRes = MsgBoxResult.Ok Then

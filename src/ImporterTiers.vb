@@ -11,8 +11,7 @@ Public Class ImporterTiers
             cmbSheets.Items.Clear()
             txtPathFile.Text = OpenExcel.FileName
 
-            Dim objFileSelect As FileInfo = New FileInfo(OpenExcel.FileName)
-            extension = objFileSelect.Extension
+            extension = New FileInfo(OpenExcel.FileName).Extension
             If extension.Equals(".csv", StringComparison.OrdinalIgnoreCase) Then
                 cmbSheets.Enabled = False
                 Dim fichier As String = OpenExcel.FileName
