@@ -19,7 +19,7 @@ Public Class Visualiseur
     ''' Created once with the form. A Thread can only be started once, so importation runs at most
     ''' one time per form instance. btnImporter_Click disables the button before starting it.
     ''' </summary>
-    Private t As New Thread(AddressOf importation)
+    Private importationThread As New Thread(AddressOf importation)
 
     ''' <summary>
     ''' Nothing whenever no analysis is running.
@@ -939,13 +939,13 @@ Public Class Visualiseur
         ' Disabled before Start so that a second click cannot start the same thread again, which
         ' would throw.
         Me.btnImporter.Enabled = False
-        Me.t.Start()
+        Me.importationThread.Start()
     End Sub
 
     Private Sub Visualiseur_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Closing is refused while the import thread is alive, also while it waits inside Invoke.
         ' The Close issued from finImportation comes with DialogResult OK and goes through.
-        If t.IsAlive AndAlso Me.DialogResult <> Windows.Forms.DialogResult.OK Then
+        If importationThread.IsAlive AndAlso Me.DialogResult <> Windows.Forms.DialogResult.OK Then
             MsgBox("le processus d'importation en cours..", MsgBoxStyle.OkOnly, "Importation de virement de salaire")
             e.Cancel = True
         End If

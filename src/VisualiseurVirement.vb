@@ -23,7 +23,7 @@ Public Class VisualiseurVirement
     ''' Created with the form and started by btnImporter_Click. FormClosing reads its state to
     ''' refuse closing while the import runs.
     ''' </summary>
-    Private t As New Threading.Thread(AddressOf importation)
+    Private importationThread As New Threading.Thread(AddressOf importation)
     Private analysethread As Threading.Thread = Nothing
 
     Sub New()
@@ -686,13 +686,13 @@ Public Class VisualiseurVirement
         btnImporter.Enabled = False
         ' t is created once with the form, and a Thread can be started only once, so the button is
         ' disabled before starting it.
-        t.Start()
+        importationThread.Start()
     End Sub
 
     Private Sub VisualiseurVirement_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Refused while the import thread is alive, also while it waits inside Invoke. The Close
         ' issued from finImportation comes with DialogResult OK and goes through.
-        If t.IsAlive AndAlso Me.DialogResult <> Windows.Forms.DialogResult.OK Then
+        If importationThread.IsAlive AndAlso Me.DialogResult <> Windows.Forms.DialogResult.OK Then
 
             MsgBox("le processus d'importation en cours..", MsgBoxStyle.OkOnly, "Importation de virement de salaire")
             e.Cancel = True
