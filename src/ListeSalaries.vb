@@ -196,7 +196,7 @@ Public Class ListeSalaries
 
     'impose la saisie des chiffres 
     Private Sub FixNum_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtRacine.KeyPress, txtSiege.KeyPress, txtOrdinal.KeyPress, txtCleRIB.KeyPress, txtCle.KeyPress, cmbVille.KeyPress, cmbBanque.KeyPress
-        ' Asc 8 is backspace. It is let through so digits can still be erased.
+        ' Backspace is let through so digits can still be erased.
         If Not IsNumeric(e.KeyChar) And e.KeyChar <> ControlChars.Back Then
             e.KeyChar = ""
         End If

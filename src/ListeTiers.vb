@@ -169,7 +169,7 @@ Public Class ListeTiers
     End Sub
 
     Private Sub FixNum_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cmbVille.KeyPress, cmbBanque.KeyPress, txtSiege.KeyPress, txtRacine.KeyPress, txtOrdinal.KeyPress, txtCle.KeyPress, txtCleRIB.KeyPress
-        ' Only digits and backspace (code 8) are let through.
+        ' Only digits and backspace are let through.
         If Not IsNumeric(e.KeyChar) And e.KeyChar <> ControlChars.Back Then e.KeyChar = ""
     End Sub
 
