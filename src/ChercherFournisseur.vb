@@ -61,14 +61,7 @@ Public Class ChercherFournisseur
     End Sub
     Private Sub FournisseurDataGridView_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles FournisseurDataGridView.KeyPress
         If Not IsInputKey(Asc(e.KeyChar)) Then
-            ' Backspace erases the last character; other control characters are not typed.
-            If e.KeyChar = ControlChars.Back AndAlso txtCherche.TextLength > 0 Then
-                txtCherche.Text = txtCherche.Text.Remove(txtCherche.TextLength - 1)
-            ElseIf Not Char.IsControl(e.KeyChar) Then
-                txtCherche.Text = txtCherche.Text + e.KeyChar
-            End If
-            txtCherche.Focus()
-            txtCherche.Select(txtCherche.TextLength, 0)
+            ParametresEtTypes.saisirDansRecherche(txtCherche, e.KeyChar)
         End If
     End Sub
 

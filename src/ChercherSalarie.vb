@@ -41,14 +41,7 @@ Public Class ChercherSalarie
 
     Private Sub SalarieDataGridView_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles SalarieDataGridView.KeyPress
         If Not Me.IsInputKey(Asc(e.KeyChar)) Then
-            ' Backspace erases the last character; other control characters are not typed.
-            If e.KeyChar = ControlChars.Back AndAlso Me.txtCherche.TextLength > 0 Then
-                Me.txtCherche.Text = Me.txtCherche.Text.Remove(Me.txtCherche.TextLength - 1)
-            ElseIf Not Char.IsControl(e.KeyChar) Then
-                Me.txtCherche.Text &= e.KeyChar
-            End If
-            Me.txtCherche.Focus()
-            Me.txtCherche.Select(Me.txtCherche.TextLength, 0)
+            ParametresEtTypes.saisirDansRecherche(Me.txtCherche, e.KeyChar)
         End If
     End Sub
 

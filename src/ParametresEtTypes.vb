@@ -177,6 +177,20 @@ Module ParametresEtTypes
 
 
     ''' <summary>
+    ''' A key pressed in a search dialog's grid goes to its search box, caret at the end: Backspace
+    ''' erases the last character; other control characters are not typed.
+    ''' </summary>
+    Sub saisirDansRecherche(ByVal recherche As ToolStripTextBox, ByVal touche As Char)
+        If touche = ControlChars.Back AndAlso recherche.TextLength > 0 Then
+            recherche.Text = recherche.Text.Remove(recherche.TextLength - 1)
+        ElseIf Not Char.IsControl(touche) Then
+            recherche.Text &= touche
+        End If
+        recherche.Focus()
+        recherche.Select(recherche.TextLength, 0)
+    End Sub
+
+    ''' <summary>
     ''' Clears text and combo selections; DateTimePickers keep their values.
     ''' </summary>
     Sub ViderControles(ByVal parent As GroupBox)
